@@ -1,0 +1,838 @@
+Option Strict Off
+Option Explicit On
+
+Imports Microsoft.VisualBasic.FileIO
+Imports VB = Microsoft.VisualBasic
+Imports System
+
+Public Class Locations
+    Private d(48, 400) As stcLocations
+
+    Public Sub New()
+        Dim ch As String = ""
+        Dim id As Integer
+        Dim sId As Integer
+
+
+        Dim eda1, eda2, eda3, eda4, tokeidoText As String
+        eda1 = ""
+        eda2 = ""
+        eda3 = ""
+        eda4 = ""
+        tokeidoText = ""
+
+
+        Dim kDo, sIndex, kIndex As Integer
+        kDo = 0
+        sIndex = 0
+        kIndex = 0
+
+        ' Any exception while reading the file, not only a missing file, switches to the embedded
+        ' resource.
+        Try
+            Dim fn As Integer = FreeFile()
+            FileOpen(fn, "data\IDOKEIDO.DAT", OpenMode.Input)
+
+            Input(fn, ch)
+            Do Until EOF(fn)
+
+                Call Input(fn, eda1)
+                Call Input(fn, eda2)
+                Call Input(fn, eda3)
+                Call Input(fn, eda4)
+                Call Input(fn, tokeidoText)
+
+
+                kIndex = Val(eda1)
+                ' Records must arrive grouped by prefecture number. A prefecture that reappears
+                ' later restarts at row 0 and overwrites its earlier rows.
+                If kIndex = kDo Then
+                    sIndex = sIndex + 1
+                Else
+                    ' Row 0 of each prefecture holds its first record. Its shi is overwritten here
+                    ' with the count of rows 1..n that follow; the leading space Str adds is
+                    ' ignored by Val in getShiNum.
+                    d(kDo, 0).shi = Str(sIndex)
+                    sIndex = 0
+                End If
+                d(kIndex, sIndex).ken = eda2
+                d(kIndex, sIndex).shi = eda3
+                d(kIndex, sIndex).yubin = eda4
+
+                d(kIndex, sIndex).tokeiHokui = tokeidoText
+
+                ' Characters 2-4, 6-7 and 9-12 are degrees, minutes and seconds. Example: 139, 45,
+                ' 30 gives 139 + 45/60 + 30/3600 = 139.7583. Val gives 0 for a non-numeric or
+                ' missing part instead of throwing.
+                d(kIndex, sIndex).tokeiDo = Val(Mid(tokeidoText, 2, 3)) _
+                                            + Val(Mid(tokeidoText, 6, 2)) / 60 _
+                                            + Val(Mid(tokeidoText, 9, 4)) / 60 / 60
+
+
+                ' Same layout at characters 15-16, 18-19 and 21-24.
+                d(kIndex, sIndex).hokuiDo = Val(Mid(tokeidoText, 15, 2)) _
+                                            + Val(Mid(tokeidoText, 18, 2)) / 60 _
+                                            + Val(Mid(tokeidoText, 21, 4)) / 60 / 60
+
+                kDo = kIndex
+            Loop
+
+
+            ' The last prefecture never sees a number change, so its count is written after the
+            ' loop.
+            d(kIndex, 0).shi = Str(sIndex)
+            FileClose(fn)
+
+        Catch ex As Exception
+
+
+            Dim locationList() As String
+            Dim stmp() As String
+            locationList = My.Resources.IDOKEIDO.Split(vbCrLf)
+            id = locationList.GetUpperBound(0)
+            For sId = 1 To id
+                stmp = locationList(sId).Split(",")
+
+                eda1 = stmp(0)
+                eda2 = stmp(1)
+                eda3 = stmp(2)
+                eda4 = stmp(3)
+                tokeidoText = stmp(4)
+
+
+                kIndex = Val(eda1)
+                If kIndex = kDo Then
+                    sIndex = sIndex + 1
+                Else
+                    d(kDo, 0).shi = Str(sIndex)
+                    sIndex = 0
+                End If
+                d(kIndex, sIndex).ken = eda2
+                d(kIndex, sIndex).shi = eda3
+                d(kIndex, sIndex).yubin = eda4
+
+                d(kIndex, sIndex).tokeiHokui = tokeidoText
+
+                d(kIndex, sIndex).tokeiDo = Val(Mid(tokeidoText, 2, 3)) _
+                                            + Val(Mid(tokeidoText, 6, 2)) / 60 _
+                                            + Val(Mid(tokeidoText, 9, 4)) / 60 / 60
+
+
+                d(kIndex, sIndex).hokuiDo = Val(Mid(tokeidoText, 15, 2)) _
+                                            + Val(Mid(tokeidoText, 18, 2)) / 60 _
+                                            + Val(Mid(tokeidoText, 21, 4)) / 60 / 60
+
+                kDo = kIndex
+            Next
+            d(kIndex, 0).shi = Str(sIndex)
+        End Try
+    End Sub
+
+    Public Structure stcLocations
+        Dim ken As String
+        Dim shi As String
+        Dim yubin As String
+        Dim tokeiHokui As String
+        Dim tokeiDo As Double
+        Dim hokuiDo As Double
+    End Structure
+
+    Default Public ReadOnly Property Location(ByVal k As Integer, ByVal s As Integer) As stcLocations
+        Get
+            Location = d(k, s)
+        End Get
+    End Property
+
+    Public ReadOnly Property ken(ByVal k As Integer, ByVal s As Integer) As String
+        Get
+            Return d(k, s).ken
+        End Get
+    End Property
+
+    Public ReadOnly Property shi(ByVal k As Integer, ByVal s As Integer) As String
+        Get
+            Return d(k, s).shi
+        End Get
+    End Property
+
+    Public ReadOnly Property yubin(ByVal k As Integer, ByVal s As Integer) As String
+        Get
+            Return d(k, s).yubin
+        End Get
+    End Property
+
+    Public ReadOnly Property tokeiHokui(ByVal k As Integer, ByVal s As Integer) As String
+        Get
+            Return d(k, s).tokeiHokui
+        End Get
+    End Property
+
+    Public ReadOnly Property tokeiDo(ByVal k As Integer, ByVal s As Integer) As Double
+        Get
+            Return d(k, s).tokeiDo
+        End Get
+    End Property
+
+    Public ReadOnly Property hokuiDo(ByVal k As Integer, ByVal s As Integer) As Double
+        Get
+            Return d(k, s).hokuiDo
+        End Get
+    End Property
+
+    Public Function getTokeiDo(ByVal ken As String, ByVal shi As String) As Double
+        Dim i As Integer = getKenNum(ken)
+        Dim j As Integer = getShiNum(ken, shi)
+        Return d(i, j).tokeiDo
+    End Function
+
+    Public Function getHokuiDo(ByVal ken As String, ByVal shi As String) As Double
+        Dim i As Integer = getKenNum(ken)
+        Dim j As Integer = getShiNum(ken, shi)
+        Return d(i, j).hokuiDo
+    End Function
+
+    Public Function getTokeiHokui(ByVal ken As String, ByVal shi As String) As String
+        Dim i As Integer = getKenNum(ken)
+        Dim j As Integer = getShiNum(ken, shi)
+        getTokeiHokui = d(i, j).tokeiHokui
+    End Function
+
+    ''' <summary>
+    ''' Returns the last match among 1..48, or 0 when none matches. Only the argument is trimmed,
+    ''' not the stored names.
+    ''' </summary>
+    Public Function getKenNum(ByVal ken As String) As Integer
+        Dim match As Integer
+        Dim ken1 As String = ken.Trim
+        For i As Integer = 1 To 48
+            If d(i, 0).ken = ken1 Then
+                match = i
+            End If
+        Next
+        Return match
+    End Function
+
+    ''' <summary>
+    ''' Searches rows 1..count only. Returns 0 when no city matches, so getTokeiDo and the others
+    ''' then read the prefecture's own row 0.
+    ''' </summary>
+    Public Function getShiNum(ByVal ken As String, ByVal shi As String) As Integer
+        Dim match, i, k As Integer
+        Dim shi1 As String = shi.Trim
+
+        k = getKenNum(ken)
+        For i = 1 To Val(Me.Location(k, 0).shi)
+            If d(k, i).shi = shi1 Then
+                match = i
+            End If
+        Next
+        getShiNum = match
+    End Function
+
+
+    ''' <summary>
+    ''' MemberwiseClone copies the reference to d, so the clone shares the same table.
+    ''' </summary>
+    Public Function Clone() As Locations
+        Return CType(Me.MemberwiseClone(), Locations)
+    End Function
+
+End Class
+
+Public Class Koudou
+    Private clrColor As System.Drawing.Color
+    Private intWidth As Integer
+    Private intStyle As Integer
+    Private bolShow As Boolean
+    Private myZahyo As SeizuZahyo
+
+    Public Sub New(ByVal zahyo As SeizuZahyo)
+        myZahyo = zahyo
+        clrColor = Color.Yellow
+        intStyle = 1
+        bolShow = True
+    End Sub
+    Public Property show
+        Get
+            Return bolShow
+        End Get
+        Set(ByVal value)
+            bolShow = value
+        End Set
+    End Property
+    Public Property width() As Integer
+        Get
+            Return intWidth
+        End Get
+        Set(ByVal Value As Integer)
+            intWidth = Value
+        End Set
+    End Property
+
+    Public Property color() As Color
+        Get
+            Return clrColor
+        End Get
+        Set(ByVal Value As Color)
+            clrColor = Value
+        End Set
+    End Property
+
+    Public Property style() As Integer
+        Get
+            Return intStyle
+        End Get
+        Set(ByVal Value As Integer)
+            intStyle = Value
+        End Set
+    End Property
+
+    Public Overloads Sub draw(ByVal zeneten As Boolean, ByVal g As Graphics, ByVal zoom As Double)
+        Dim sKaiten, sChokkaku As Single
+        Dim x2, y2 As Integer
+        Dim lastX2, lastY2 As Integer
+        Dim Di As Integer
+        Dim Pi As Double = System.Math.PI
+        Dim sekkeiJi, sekiiDo As Single
+        Dim shazi As Single
+        Dim sekkeisekii As stcSekkeiSekiiZahyo
+        Dim pen1 As New System.Drawing.Pen(clrColor)
+
+        If Not bolShow Then Exit Sub
+
+        ' Other values keep the pen's default solid style. The constructor starts at 1, dotted.
+        Select Case intStyle
+            Case 0
+                pen1.DashStyle = System.Drawing.Drawing2D.DashStyle.Solid
+            Case 1
+                pen1.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
+            Case 2
+                pen1.DashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        End Select
+
+        shazi = -66.5 * pi / 180
+
+        ' 181 points in 2° steps. The 360° point repeats 0°, so the curve closes.
+        For Di = 0 To 360 Step 2
+            sekiiDo = Di * pi / 180
+            ' Atan only returns -90°..90°. The branches below add 180° for 90 ≤ Di < 270 so the
+            ' angle stays in Di's half of the circle.
+            sChokkaku = Math.Atan(-Math.Tan(sekiiDo) * Math.Sin(shazi))
+
+            If Di < 90 Then
+                sKaiten = sChokkaku
+            ElseIf Di < 180 Then
+                sKaiten = sChokkaku + pi
+            ElseIf Di < 270 Then
+                sKaiten = sChokkaku + pi
+            Else
+                sKaiten = sChokkaku
+            End If
+
+
+            ' In the zeneten False branch both angles are negated before the same toMelleno
+            ' projection.
+            sekkeiJi = Math.Atan(-Math.Sin(sKaiten) / Math.Tan(shazi))
+            If zeneten Then
+                sekkeisekii.setRadValue(sKaiten, sekkeiJi)
+                x2 = (myZahyo.toMelleno(sekkeisekii).x * zoom)
+                y2 = (myZahyo.toMelleno(sekkeisekii).y * zoom)
+            Else
+                sekkeisekii.setRadValue(-sKaiten, -sekkeiJi)
+                x2 = (myZahyo.toMelleno(sekkeisekii).x * zoom)
+                y2 = (myZahyo.toMelleno(sekkeisekii).y * zoom)
+            End If
+
+            ' The first point only seeds lastX2 and lastY2. Each later point draws one segment
+            ' back to the previous one, rounded to whole pixels.
+            If Di <> 0 Then
+                g.DrawLine(pen1, x2, y2, lastX2, lastY2)
+            End If
+            lastX2 = x2
+            lastY2 = y2
+
+        Next Di
+    End Sub
+
+End Class
+
+Public Class Koses
+
+    ''' <summary>
+    ''' Star numbers index this array directly, so they must lie in 1..121000. Unfilled slots stay
+    ''' Nothing and every loop skips them.
+    ''' </summary>
+    Private clsKose(121000) As Tentai
+    Private myIdoKeido As stcIdoKeidoZahyo
+    Private myZahyo As SeizuZahyo
+    Private datGdayJST As Date
+    Private intKoseNum As Integer
+    Private intMinTokyu As Integer
+    Private intLineWidth As Integer
+    Private intLineStyle As Integer
+    Private intFontSize As Integer
+    Private sngWidth As Single
+    Private clrColor As Color
+    Private bolSpectrum As Boolean
+    Private bolFill As Boolean
+    Private bolMug As Boolean
+    Private bolShowNum As Boolean
+    Private bolShow As Boolean
+    Private clrSpectrum As New System.Collections.Hashtable
+
+    Public Sub New(ByVal zahyo As SeizuZahyo, ByVal fileName As String)
+        Dim str() As String
+        Dim tokyu As Integer
+        Dim i As Integer, k As Integer, j As Integer
+        Dim businX As Single
+        Dim businY As Single
+
+        Dim strAraki As String = ""
+        Dim strBusin As String = ""
+        Dim strKeii As String = ""
+        Dim strSpectrum As String = ""
+
+        myZahyo = zahyo
+
+        Try
+            Dim fn As Integer = FreeFile()
+            FileOpen(fn, "data\" + fileName, OpenMode.Input)
+
+            j = 0
+            Input(fn, strAraki)
+            Do Until EOF(fn)
+                j = j + 1
+                Call Input(fn, i)
+                Call Input(fn, strBusin)
+                Call Input(fn, strKeii)
+                Call Input(fn, tokyu)
+                Try
+                    ' The whole field is kept here, whereas the resource path keeps only its first
+                    ' letter. draw looks colours up by this exact string.
+                    Call Input(fn, strSpectrum)
+                Catch ex As Exception
+                    strSpectrum = "N"
+                End Try
+                ' A record numbered 0 is stored under its position j. A later record with the same
+                ' number replaces the earlier star.
+                If i = 0 Then i = j
+                clsKose(i) = New Tentai
+                clsKose(i).tokyu = tokyu
+                clsKose(i).sekkei.setHM(strBusin)
+                clsKose(i).sekii.setDMS(strKeii)
+                clsKose(i).spectrum = strSpectrum
+
+            Loop
+            ' This is the record count, not the highest star number. Stars numbered above it are
+            ' skipped by draw and by the setters.
+            intKoseNum = j
+            FileClose(fn)
+
+        Catch ex As Exception
+            Dim ekiN As Integer
+            ' MILKYWAY is only a starting value. A name not listed below keeps ekiN at 0, so no
+            ' stars load.
+            str = Split(My.Resources.MILKYWAY, vbCrLf)
+            If fileName.ToLower = "yale45" Then
+                str = Split(My.Resources.YALE45, vbCrLf)
+                ekiN = str.GetUpperBound(0) - 1
+            ElseIf fileName.ToLower = "kosei.dat" Then
+                str = Split(My.Resources.KOSEI, vbCrLf)
+                ekiN = str.GetUpperBound(0) - 1
+            ElseIf fileName.ToLower = "yale" Then
+                str = Split(My.Resources.YALE, vbCrLf)
+                ekiN = str.GetUpperBound(0) - 1
+            ElseIf fileName.ToLower = "hip_main" Then
+                str = Split(My.Resources.HIP_MAIN, vbCrLf)
+                ekiN = str.GetUpperBound(0) - 1
+            ElseIf fileName.ToLower = "milkyway.dat" Then
+                str = Split(My.Resources.MILKYWAY, vbCrLf)
+                ekiN = str.GetUpperBound(0) - 1
+            End If
+
+            Dim items() As String
+            For j = 1 To ekiN
+                ' The limit of 5 keeps any further commas inside the last field. A line with fewer
+                ' than four fields throws out of the constructor.
+                items = Split(str(j), ",", 5)
+                i = Val(items(0))
+                strBusin = items(1)
+                strKeii = items(2)
+                tokyu = Val(items(3))
+                If i > k Then k = i
+
+                ' A missing or empty fifth field throws here and becomes "N".
+                Try
+                    strSpectrum = items(4).Substring(0, 1)
+                Catch ex2 As Exception
+                    strSpectrum = "N"
+                End Try
+
+                If i = 0 Then i = j
+
+                clsKose(i) = New Tentai
+                clsKose(i).tokyu = tokyu
+                clsKose(i).sekii.setDMS(strKeii)
+                clsKose(i).sekkei.setHM(strBusin)
+                clsKose(i).spectrum = strSpectrum
+
+                businY = clsKose(i).sekkei.ji
+                businX = clsKose(i).sekii.deg
+            Next
+
+            ' k tracks the highest star number, so stars numbered above the line count are still
+            ' reached by the 1..koseN loops.
+            If k > ekiN Then
+                intKoseNum = k
+            Else
+                intKoseNum = ekiN
+            End If
+        End Try
+
+        datGdayJST = Now()
+        ' Date + String joins the date's text and the time, and CType parses it back using the
+        ' current culture. The result is today at 20:00.
+        datGdayJST = CType(datGdayJST.Date + " 20:00:00", Date)
+
+        clrColor = Color.Yellow
+        intMinTokyu = 6
+        sngWidth = 2
+        intLineWidth = 1
+        intFontSize = 3
+        ' These are stored only in the fields. The constructor bypasses the idoKeido and gDayJST
+        ' setters, so the stars get this position and date only when those properties are set.
+        myIdoKeido.setValue(135, 35)
+        bolFill = True
+        bolMug = False
+        bolShow = True
+
+        clrSpectrum("O") = Color.DeepSkyBlue
+        clrSpectrum("B") = Color.LightSkyBlue
+        clrSpectrum("A") = Color.White
+        clrSpectrum("F") = Color.Khaki
+        clrSpectrum("G") = Color.Yellow
+        clrSpectrum("K") = Color.Orange
+        clrSpectrum("M") = Color.Red
+        ' This copies the colour at construction time. draw uses the current color for "N" stars
+        ' and never reads this entry.
+        clrSpectrum("N") = clrColor
+    End Sub
+
+    Default Public ReadOnly Property kose(ByVal i As Integer) As Tentai
+        Get
+            kose = clsKose(i)
+        End Get
+    End Property
+
+
+    Public ReadOnly Property zahyo() As SeizuZahyo
+        Get
+            zahyo = myZahyo
+        End Get
+    End Property
+
+    Public Property gDayJST() As Date
+        Get
+            gDayJST = datGdayJST
+        End Get
+        Set(ByVal Value As Date)
+            Dim i As Integer
+            datGdayJST = Value
+            For i = 1 To intKoseNum
+                If clsKose(i) Is Nothing Then Continue For
+                clsKose(i).gdayJst = Value
+            Next i
+        End Set
+    End Property
+
+    Public Property color() As Color
+        Get
+            color = clrColor
+        End Get
+        Set(ByVal Value As Color)
+            clrColor = Value
+        End Set
+    End Property
+
+    Public ReadOnly Property koseN() As Integer
+        Get
+            koseN = intKoseNum
+        End Get
+    End Property
+
+    Public Property idoKeido() As stcIdoKeidoZahyo
+        Get
+            idoKeido = myIdoKeido
+        End Get
+        Set(ByVal Value As stcIdoKeidoZahyo)
+            Dim i As Integer
+            myIdoKeido = Value
+            For i = 1 To intKoseNum
+                If clsKose(i) Is Nothing Then Continue For
+                clsKose(i).idokeido = Value
+            Next
+        End Set
+    End Property
+
+
+    Public Property minTokyu() As Integer
+        Get
+            minTokyu = intMinTokyu
+        End Get
+        Set(ByVal Value As Integer)
+            intMinTokyu = Value
+        End Set
+    End Property
+
+    Public Property showSpectrum() As Boolean
+        Get
+            Return bolSpectrum
+        End Get
+        Set(ByVal value As Boolean)
+            bolSpectrum = value
+        End Set
+    End Property
+
+    Public Property fill() As Boolean
+        Get
+            fill = bolFill
+        End Get
+        Set(ByVal Value As Boolean)
+            bolFill = Value
+        End Set
+    End Property
+
+    Public Property mug() As Boolean
+        Get
+            mug = bolMug
+        End Get
+        Set(ByVal Value As Boolean)
+            bolMug = Value
+        End Set
+    End Property
+
+
+    Public Property width() As Single
+        Get
+            width = sngWidth
+        End Get
+        Set(ByVal Value As Single)
+            sngWidth = Value
+        End Set
+    End Property
+
+    Public Property lineWidth() As Integer
+        Get
+            lineWidth = intLineWidth
+        End Get
+        Set(ByVal Value As Integer)
+            intLineWidth = Value
+        End Set
+    End Property
+
+    Public Property lineStyle() As Integer
+        Get
+            lineStyle = intLineStyle
+        End Get
+        Set(ByVal Value As Integer)
+            intLineStyle = Value
+        End Set
+    End Property
+
+    Public Property showNum() As Boolean
+        Get
+            showNum = bolShowNum
+        End Get
+        Set(ByVal value As Boolean)
+            bolShowNum = value
+        End Set
+    End Property
+    Public Property show() As Boolean
+        Get
+            Return bolShow
+        End Get
+        Set(ByVal value As Boolean)
+            bolShow = value
+        End Set
+    End Property
+
+    Public Property spectrumColor(ByVal t As String) As Color
+        Get
+            Return clrSpectrum(t)
+        End Get
+        Set(ByVal value As Color)
+            clrSpectrum(t) = value
+        End Set
+    End Property
+
+    Overridable Overloads Sub draw(ByVal zenOrNan As Boolean, ByVal g As Graphics, ByVal zoom As Double)
+        If Not bolShow Then Exit Sub
+
+        Dim x, y, x2, y2, r, ft As Single
+        Dim i As Integer
+        Dim pen1 As New System.Drawing.Pen(clrColor)
+        Dim br1 As New System.Drawing.SolidBrush(clrColor)
+        ' Font size scales with zoom, so zoom must be positive; GDI+ rejects a size of 0 or less.
+        Dim fnt1 As New System.Drawing.Font("ＭＳ　ゴシック", intFontSize * zoom)
+
+        pen1.Width = intLineWidth
+
+        For i = 1 To intKoseNum
+            If clsKose(i) Is Nothing Then Continue For
+            If bolMug Then
+                ' Each magnitude step divides the disc area by 2.5. Example with width 2:
+                ' magnitude 1 gives r 1, magnitude 3 gives 0.4, and magnitude 0 gives about 1.58.
+                r = (sngWidth / 2) / (Math.Sqrt(2.5) ^ (clsKose(i).tokyu - 1))
+            Else
+                ' Magnitudes above 6 are drawn as 6. There is no lower clamp.
+                If clsKose(i).tokyu > 6 Then
+                    ft = 6
+                Else
+                    ft = clsKose(i).tokyu
+                End If
+
+                ' Linear scale. With width 2, magnitude 6 gives r 1/13, 0 gives 1, and -1 gives
+                ' 15/13.
+                r = sngWidth / 2 / 13 * (13 - ft * 2)
+            End If
+
+            If zenOrNan Then
+                x2 = myZahyo.toMelleno(clsKose(i).sekkeiSekii).x
+                y2 = myZahyo.toMelleno(clsKose(i).sekkeiSekii).y
+            Else
+                x2 = myZahyo.toNanten(clsKose(i).sekkeiSekii).x
+                y2 = myZahyo.toNanten(clsKose(i).sekkeiSekii).y
+            End If
+
+            ' Only radius and position scale with zoom, not the outline pen width.
+            r = r * zoom
+            x = x2 * zoom
+            y = y2 * zoom
+
+            ' Skips stars fainter than minTokyu and slots whose sekiiDo, sekkeiJi and tokyu are
+            ' all 0.
+            If CInt(clsKose(i).tokyu) <= intMinTokyu And (clsKose(i).sekkeiSekii.sekiiDo <> 0 Or clsKose(i).sekkeiSekii.sekkeiJi <> 0 Or clsKose(i).tokyu <> 0) Then
+                If Me.showSpectrum Then
+                    If clsKose(i).spectrum = "N" Then
+                        pen1.Color = clrColor
+                        br1.Color = clrColor
+                    Else
+                        ' A key with no entry yields Color.Empty, which has alpha 0, so that star
+                        ' is not visible.
+                        pen1.Color = clrSpectrum(clsKose(i).spectrum)
+                        br1.Color = clrSpectrum(clsKose(i).spectrum)
+                    End If
+                End If
+
+                If bolFill Then
+                    g.FillEllipse(br1, x - r, y - r, r * 2, r * 2)  'FILL
+                Else
+                    g.DrawEllipse(pen1, x - r, y - r, r * 2, r * 2)
+                End If
+                If bolShowNum Then drawText(zenOrNan, i.ToString(), fnt1, br1, "R", 5, clsKose(i).sekkeiSekii, g, zoom)
+            End If
+        Next
+    End Sub
+
+
+    Private Sub drawText(ByVal zenOrNan As Boolean, ByVal text As String, ByVal fnt As Font, ByVal br As Brush, ByVal formatType As String, ByVal offset As Integer, ByVal sekkeisekii As stcSekkeiSekiiZahyo, ByVal g As Graphics, ByVal zoom As Double)
+        Dim degrees As Integer
+        Dim xoff As Double, yoff As Double
+        Dim matrix1 As New System.Drawing.Drawing2D.Matrix
+        Dim matrix2 As New System.Drawing.Drawing2D.Matrix
+        Dim currentPoint As PointF
+        currentPoint = New PointF
+        Dim sf As New StringFormat()
+        Dim tmpXi, tmpYi As Integer
+
+        ' An unknown formatType leaves default alignment and zero offsets.
+        Select Case formatType
+            Case "R"
+                sf.Alignment = StringAlignment.Near
+                sf.LineAlignment = StringAlignment.Center
+                xoff = -offset
+                yoff = (0)
+            Case "TR"
+                sf.Alignment = StringAlignment.Near
+                sf.LineAlignment = StringAlignment.Far
+                xoff = -offset
+                yoff = (offset)
+            Case "BR"
+                sf.Alignment = StringAlignment.Near
+                sf.LineAlignment = StringAlignment.Near
+                xoff = -offset
+                yoff = -offset
+            Case "L"
+                sf.Alignment = StringAlignment.Far
+                sf.LineAlignment = StringAlignment.Center
+                xoff = offset
+                yoff = (0)
+            Case "TL"
+                sf.Alignment = StringAlignment.Far
+                sf.LineAlignment = StringAlignment.Far
+                xoff = offset
+                yoff = (offset)
+            Case "BL"
+                sf.Alignment = StringAlignment.Far
+                sf.LineAlignment = StringAlignment.Far
+                xoff = offset
+                yoff = -offset
+            Case "T"
+                sf.Alignment = StringAlignment.Center
+                sf.LineAlignment = StringAlignment.Far
+                xoff = 0
+                yoff = (offset)
+            Case "B"
+                sf.Alignment = StringAlignment.Center
+                sf.LineAlignment = StringAlignment.Near
+                xoff = 0
+                yoff = -offset
+        End Select
+
+        If zenOrNan Then
+            ' Pixel offsets become angle offsets before projecting, so the label stays beside its
+            ' star at any zoom. Example with seiyaR 100 at sekiiDo 0: xOff -5 shifts sekkeiJi by
+            ' about -0.0955 h, and yOff 5 shifts sekiiDo by 4.5°.
+            sekkeisekii.sekkeiJi = sekkeisekii.sekkeiJi + xOff * 12 / (Math.PI * myZahyo.seiyaR * (90 - sekkeisekii.sekiiDo) / 180) / 4
+            sekkeisekii.sekiiDo = sekkeisekii.sekiiDo + yOff * 180 / myZahyo.seiyaR / 2
+
+            tmpXi = myZahyo.toMelleno(sekkeisekii).x * zoom
+            tmpYi = myZahyo.toMelleno(sekkeisekii).y * zoom
+
+            ' Turns the label 15° per hour of sekkeiJi, plus 180° on this chart. The Integer
+            ' rounds to whole degrees.
+            degrees = 180 + sekkeisekii.sekkeiJi * 15
+        Else
+            sekkeisekii.sekkeiJi = sekkeisekii.sekkeiJi - xOff * 12 / (Math.PI * myZahyo.seiyaR * (90 - sekkeisekii.sekiiDo) / 180) / 4
+            sekkeisekii.sekiiDo = sekkeisekii.sekiiDo - yOff * 180 / myZahyo.seiyaR / 2
+
+            tmpXi = myZahyo.toNanten(sekkeisekii).x * zoom
+            tmpYi = myZahyo.toNanten(sekkeisekii).y * zoom
+
+            ' Offsets are subtracted and the angle negated for the toNanten chart.
+            degrees = -sekkeisekii.sekkeiJi * 15
+        End If
+        currentPoint = New PointF(tmpXi, tmpYi)
+
+        ' The rotation replaces g's existing transform rather than adding to it. The old transform
+        ' is saved in matrix1 and restored after drawing.
+        matrix2.Reset()
+        matrix2.RotateAt(degrees, currentPoint, System.Drawing.Drawing2D.MatrixOrder.Append)
+        matrix1 = g.Transform
+        g.Transform = matrix2
+        g.DrawString(text, fnt, br, tmpXi, tmpYi, sf)
+        g.Transform = matrix1
+
+        matrix2.Dispose()
+        matrix1.Dispose()
+        sf.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' The clone shares clsKose and clrSpectrum, so star or colour changes through either show in
+    ''' both.
+    ''' </summary>
+    Public Function Clone() As Koses
+        Return CType(Me.MemberwiseClone(), Koses)
+    End Function
+End Class
