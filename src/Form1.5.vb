@@ -142,6 +142,12 @@ Partial Public Class Form1
 		TextBox4.Width = CInt(TextBox4.Font.Size * (TextBox4.TextLength + 3) * 1.2) '20170417
 	End Sub
 
+	Private Sub mouseDownToDrag(ByVal aPicturebox As PictureBox, ByVal aPanel As Panel, ByVal e As System.Windows.Forms.MouseEventArgs)
+		'押された点（スクリーン座標）とスクロールバーの位置を覚えて、ドラッグを始める
+		pntDrag = aPicturebox.PointToScreen(New Point(e.X, e.Y))
+		pntScrollPosition = aPanel.AutoScrollPosition
+		F_MusDrag = True
+	End Sub
 	Private Sub mouseMoveToDrag(ByVal aPicturebox As PictureBox, ByVal aPanel As Panel, ByVal e As System.Windows.Forms.MouseEventArgs)
 		'ドラッグして移動
 		'pntDragは押されたときの座標、pntScrollPositionはスクロールバーの位置
@@ -371,15 +377,15 @@ Partial Public Class Form1
 	Private Sub setComboBoxLocation()
 		Dim i As Integer, maxShi As Integer
 		For i = 1 To 47
-			ComboBoxKen.Items.Add((myLocations.get_ken(i, 1)))	'都道府県
+			ComboBoxKen.Items.Add((myLocations.ken(i, 1)))	'都道府県
 		Next
 		' Index 24 is the 25th prefecture, matching the 25 passed to get_shi; entry 0 of get_shi
 		' holds the city count as text.
 		ComboBoxKen.SelectedIndex = 25 - 1					'岩手に設定
-		maxShi = CInt(Val(myLocations.get_shi(25, 0)))	'岩手県に含まれる市の数
+		maxShi = CInt(Val(myLocations.shi(25, 0)))	'岩手県に含まれる市の数
 		ComboBoxShi.Items.Clear()							'全部クリアしてから
 		For i = 1 To maxShi
-			ComboBoxShi.Items.Add(myLocations.get_shi(25, i))	'岩手県の市
+			ComboBoxShi.Items.Add(myLocations.shi(25, i))	'岩手県の市
 		Next
 		' At least one city must be listed, or selecting index 0 fails.
 		ComboBoxShi.SelectedIndex = 0						'先頭に設定

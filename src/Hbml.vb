@@ -143,13 +143,13 @@ Public Class Hbml
         '月
         strHbml = strHbml & "   <moon show=" & hm.seizu.moon.show.ToString & " color=" & toHtmlColor(hm.seizu.moon.color) & " shadowcolor=" & toHtmlColor(hm.seizu.moon.kageColor) & " fill=" & hm.seizu.moon.fill.ToString & " shadowfill=" & hm.seizu.moon.fillKage.ToString & " width=" & Int((hm.seizu.moon.width * pxTomm) + 0.1).ToString & " />" & vbCrLf
         '金星
-        strHbml = strHbml & "   <venus show=" & hm.seizu.venus.show.ToString & " jan=" & hm.seizu.venus.jan.ToString & " feb=" & hm.seizu.venus.feb.ToString & " mar=" & hm.seizu.venus.mar.ToString & " apr=" & hm.seizu.venus.apr.ToString & " may=" & hm.seizu.venus.may.ToString & " jun=" & hm.seizu.venus.jun.ToString & " jul=" & hm.seizu.venus.jul.ToString & " aug=" & hm.seizu.venus.aug.ToString & " sep=" & hm.seizu.venus.sep.ToString & " oct=" & hm.seizu.venus.oct.ToString & " nov=" & hm.seizu.venus.nov.ToString & " dec=" & hm.seizu.venus.dec.ToString & " dec31=" & hm.seizu.venus.dec31.ToString & " color=" & toHtmlColor(hm.seizu.venus.color) & " width=" & Int((hm.seizu.venus.width * pxTomm) + 0.1).ToString & " />" & vbCrLf
+        strHbml = strHbml & "   <venus show=" & hm.seizu.venus.show.ToString & " jan=" & hm.seizu.venus(1).ToString & " feb=" & hm.seizu.venus(2).ToString & " mar=" & hm.seizu.venus(3).ToString & " apr=" & hm.seizu.venus(4).ToString & " may=" & hm.seizu.venus(5).ToString & " jun=" & hm.seizu.venus(6).ToString & " jul=" & hm.seizu.venus(7).ToString & " aug=" & hm.seizu.venus(8).ToString & " sep=" & hm.seizu.venus(9).ToString & " oct=" & hm.seizu.venus(10).ToString & " nov=" & hm.seizu.venus(11).ToString & " dec=" & hm.seizu.venus(12).ToString & " dec31=" & hm.seizu.venus(13).ToString & " color=" & toHtmlColor(hm.seizu.venus.color) & " width=" & Int((hm.seizu.venus.width * pxTomm) + 0.1).ToString & " />" & vbCrLf
         '火星
-        strHbml = strHbml & "   <mars show=" & hm.seizu.mars.show.ToString & " jan=" & hm.seizu.mars.jan.ToString & " feb=" & hm.seizu.mars.feb.ToString & " mar=" & hm.seizu.mars.mar.ToString & " apr=" & hm.seizu.mars.apr.ToString & " may=" & hm.seizu.mars.may.ToString & " jun=" & hm.seizu.mars.jun.ToString & " jul=" & hm.seizu.mars.jul.ToString & " aug=" & hm.seizu.mars.aug.ToString & " sep=" & hm.seizu.mars.sep.ToString & " oct=" & hm.seizu.mars.oct.ToString & " nov=" & hm.seizu.mars.nov.ToString & " dec=" & hm.seizu.mars.dec.ToString & " dec31=" & hm.seizu.mars.dec31.ToString & " color=" & toHtmlColor(hm.seizu.mars.color) & " width=" & Int((hm.seizu.mars.width * pxTomm) + 0.1).ToString & " />" & vbCrLf
+        strHbml = strHbml & "   <mars show=" & hm.seizu.mars.show.ToString & " jan=" & hm.seizu.mars(1).ToString & " feb=" & hm.seizu.mars(2).ToString & " mar=" & hm.seizu.mars(3).ToString & " apr=" & hm.seizu.mars(4).ToString & " may=" & hm.seizu.mars(5).ToString & " jun=" & hm.seizu.mars(6).ToString & " jul=" & hm.seizu.mars(7).ToString & " aug=" & hm.seizu.mars(8).ToString & " sep=" & hm.seizu.mars(9).ToString & " oct=" & hm.seizu.mars(10).ToString & " nov=" & hm.seizu.mars(11).ToString & " dec=" & hm.seizu.mars(12).ToString & " dec31=" & hm.seizu.mars(13).ToString & " color=" & toHtmlColor(hm.seizu.mars.color) & " width=" & Int((hm.seizu.mars.width * pxTomm) + 0.1).ToString & " />" & vbCrLf
         '木星
-        strHbml = strHbml & "   <jupiter show=" & hm.seizu.jupiter.show.ToString & " jan=" & hm.seizu.jupiter.jan.ToString & " feb=" & hm.seizu.jupiter.feb.ToString & " mar=" & hm.seizu.jupiter.mar.ToString & " apr=" & hm.seizu.jupiter.apr.ToString & " may=" & hm.seizu.jupiter.may.ToString & " jun=" & hm.seizu.jupiter.jun.ToString & " jul=" & hm.seizu.jupiter.jul.ToString & " aug=" & hm.seizu.jupiter.aug.ToString & " sep=" & hm.seizu.jupiter.sep.ToString & " oct=" & hm.seizu.jupiter.oct.ToString & " nov=" & hm.seizu.jupiter.nov.ToString & " dec=" & hm.seizu.jupiter.dec.ToString & " dec31=" & hm.seizu.jupiter.dec31.ToString & " color=" & toHtmlColor(hm.seizu.jupiter.color) & " width=" & Int((hm.seizu.jupiter.width * pxTomm) + 0.1).ToString & " />" & vbCrLf
+        strHbml = strHbml & "   <jupiter show=" & hm.seizu.jupiter.show.ToString & " jan=" & hm.seizu.jupiter(1).ToString & " feb=" & hm.seizu.jupiter(2).ToString & " mar=" & hm.seizu.jupiter(3).ToString & " apr=" & hm.seizu.jupiter(4).ToString & " may=" & hm.seizu.jupiter(5).ToString & " jun=" & hm.seizu.jupiter(6).ToString & " jul=" & hm.seizu.jupiter(7).ToString & " aug=" & hm.seizu.jupiter(8).ToString & " sep=" & hm.seizu.jupiter(9).ToString & " oct=" & hm.seizu.jupiter(10).ToString & " nov=" & hm.seizu.jupiter(11).ToString & " dec=" & hm.seizu.jupiter(12).ToString & " dec31=" & hm.seizu.jupiter(13).ToString & " color=" & toHtmlColor(hm.seizu.jupiter.color) & " width=" & Int((hm.seizu.jupiter.width * pxTomm) + 0.1).ToString & " />" & vbCrLf
         '土星
-        strHbml = strHbml & "   <saturn show=" & hm.seizu.saturn.show.ToString & " jan=" & hm.seizu.saturn.jan.ToString & " feb=" & hm.seizu.saturn.feb.ToString & " mar=" & hm.seizu.saturn.mar.ToString & " apr=" & hm.seizu.saturn.apr.ToString & " may=" & hm.seizu.saturn.may.ToString & " jun=" & hm.seizu.saturn.jun.ToString & " jul=" & hm.seizu.saturn.jul.ToString & " aug=" & hm.seizu.saturn.aug.ToString & " sep=" & hm.seizu.saturn.sep.ToString & " oct=" & hm.seizu.saturn.oct.ToString & " nov=" & hm.seizu.saturn.nov.ToString & " dec=" & hm.seizu.saturn.dec.ToString & " dec31=" & hm.seizu.saturn.dec31.ToString & " color=" & toHtmlColor(hm.seizu.saturn.color) & " width=" & Int((hm.seizu.saturn.width * pxTomm) + 0.1).ToString & " />" & vbCrLf
+        strHbml = strHbml & "   <saturn show=" & hm.seizu.saturn.show.ToString & " jan=" & hm.seizu.saturn(1).ToString & " feb=" & hm.seizu.saturn(2).ToString & " mar=" & hm.seizu.saturn(3).ToString & " apr=" & hm.seizu.saturn(4).ToString & " may=" & hm.seizu.saturn(5).ToString & " jun=" & hm.seizu.saturn(6).ToString & " jul=" & hm.seizu.saturn(7).ToString & " aug=" & hm.seizu.saturn(8).ToString & " sep=" & hm.seizu.saturn(9).ToString & " oct=" & hm.seizu.saturn(10).ToString & " nov=" & hm.seizu.saturn(11).ToString & " dec=" & hm.seizu.saturn(12).ToString & " dec31=" & hm.seizu.saturn(13).ToString & " color=" & toHtmlColor(hm.seizu.saturn.color) & " width=" & Int((hm.seizu.saturn.width * pxTomm) + 0.1).ToString & " />" & vbCrLf
         strHbml = strHbml & " </field>" & vbCrLf
         '星座早見盤外枠、スケール設定部分
         strHbml = strHbml & " <scale width=" & (Int(hm.zahyo.wakuWidth * pxTomm * 10) / 10).ToString & " color=" & toHtmlColor(hm.seizu.memori.color) & " >" & vbCrLf
@@ -186,10 +186,10 @@ Public Class Hbml
         For i = 1 To intText
             ' Positions are truncated to whole millimetres with no offset, unlike widths, so 12.9
             ' mm becomes 12.
-            strHbml = strHbml & " <text page=" & hm.userTexts.item(i).page.ToString & " left=" & Int((hm.userTexts.item(i).x * pxTomm)).ToString & " top=" & Int((hm.userTexts.item(i).y * pxTomm)).ToString & " color=" & toHtmlColor(hm.userTexts.item(i).color) & " size=" & Int((hm.userTexts.item(i).fontSize * pxToPt) + 0.3).ToString & " font=""" & hm.userTexts.item(i).fontName & """ >" & vbCrLf
+            strHbml = strHbml & " <text page=" & hm.userTexts.userText(i).page.ToString & " left=" & Int((hm.userTexts.userText(i).x * pxTomm)).ToString & " top=" & Int((hm.userTexts.userText(i).y * pxTomm)).ToString & " color=" & toHtmlColor(hm.userTexts.userText(i).color) & " size=" & Int((hm.userTexts.userText(i).fontSize * pxToPt) + 0.3).ToString & " font=""" & hm.userTexts.userText(i).fontName & """ >" & vbCrLf
             ' The text body goes on its own line between the opening and closing tags, exactly as
             ' stored.
-            strHbml = strHbml & "   " & hm.userTexts.item(i).text & vbCrLf '改行コードは、どうするか
+            strHbml = strHbml & "   " & hm.userTexts.userText(i).text & vbCrLf '改行コードは、どうするか
             strHbml = strHbml & " </text>" & vbCrLf
         Next
         '線の取り込み
@@ -197,7 +197,7 @@ Public Class Hbml
         For i = 1 To intline
             ' Line width and style index are stored without unit conversion, and setParam reads
             ' them the same way.
-            strHbml = strHbml & " <line page=" & hm.userLines.item(i).page.ToString & " color=" & toHtmlColor(hm.userLines.item(i).color) & " x1=" & Int((hm.userLines.item(i).p1.X * pxTomm)).ToString & " y1=" & Int((hm.userLines.item(i).p1.Y * pxTomm)).ToString & " x2=" & Int((hm.userLines.item(i).p2.X * pxTomm)).ToString & " y2=" & Int((hm.userLines.item(i).p2.Y * pxTomm)).ToString & " width=" & hm.userLines.item(i).width.ToString & " style=" & toLineStyle(hm.userLines.item(i).style) & " />" & vbCrLf
+            strHbml = strHbml & " <line page=" & hm.userLines.userLine(i).page.ToString & " color=" & toHtmlColor(hm.userLines.userLine(i).color) & " x1=" & Int((hm.userLines.userLine(i).p1.X * pxTomm)).ToString & " y1=" & Int((hm.userLines.userLine(i).p1.Y * pxTomm)).ToString & " x2=" & Int((hm.userLines.userLine(i).p2.X * pxTomm)).ToString & " y2=" & Int((hm.userLines.userLine(i).p2.Y * pxTomm)).ToString & " width=" & hm.userLines.userLine(i).width.ToString & " style=" & toLineStyle(hm.userLines.userLine(i).style) & " />" & vbCrLf
         Next
         strHbml = strHbml & "</hbml>" & vbCrLf
         '　注記情報は未対応
@@ -260,8 +260,8 @@ Public Class Hbml
         Dim arg() As String    ' 行内を、タグ、属性、値 としてに分離した配列
         Dim cityValue As String = Nothing  ' locationタグのcity属性の値
         Dim prefValue As String = Nothing  ' locationタグのpref属性の値
-        ' getHtbml's result replaces the 501-slot array declared above. The loop reads indexes 0
-        ' to 500 and stops at the first empty entry. The result therefore needs an empty entry
+        ' getHtbml's result replaces the 501-slot array declared above. getHtbml fills it from
+        ' index 1, so the loop reads indexes 1 to 500 and stops at the first empty entry. The result therefore needs an empty entry
         ' before its end, or at least 501 entries, or the index runs past its upper bound and
         ' throws.
         htmlOneLine = Engine.getHtbml(strHbml)
@@ -273,7 +273,7 @@ Public Class Hbml
         ln = 1
         ch = 1
 
-        For line = 0 To 500  '行のループ
+        For line = 1 To 500  '行のループ
 
             'hbml内のデータを、変数へ代入
             tag = ""
@@ -354,7 +354,7 @@ Public Class Hbml
                             If prefValue <> Nothing And cityValue <> Nothing Then
                                 kenNum = lc.getKenNum(prefValue)
                                 shiNum = lc.getShiNum(prefValue, cityValue)
-                                hm.location = lc.item(kenNum, shiNum)
+                                hm.location = lc(kenNum, shiNum)
                             End If
                         Case "date"             '表示日設定　dateタグ
                             ' An empty value leaves year or month unchanged. CInt throws on a
@@ -493,31 +493,31 @@ Public Class Hbml
                                 Case "show"
                                     hm.seizu.venus.show = getBoolean(attr03)
                                 Case "jan"
-                                    hm.seizu.venus.jan = getBoolean(attr03)
+                                    hm.seizu.venus(1) = getBoolean(attr03)
                                 Case "feb"
-                                    hm.seizu.venus.feb = getBoolean(attr03)
+                                    hm.seizu.venus(2) = getBoolean(attr03)
                                 Case "mar"
-                                    hm.seizu.venus.mar = getBoolean(attr03)
+                                    hm.seizu.venus(3) = getBoolean(attr03)
                                 Case "apr"
-                                    hm.seizu.venus.apr = getBoolean(attr03)
+                                    hm.seizu.venus(4) = getBoolean(attr03)
                                 Case "may"
-                                    hm.seizu.venus.may = getBoolean(attr03)
+                                    hm.seizu.venus(5) = getBoolean(attr03)
                                 Case "jun"
-                                    hm.seizu.venus.jun = getBoolean(attr03)
+                                    hm.seizu.venus(6) = getBoolean(attr03)
                                 Case "jul"
-                                    hm.seizu.venus.jul = getBoolean(attr03)
+                                    hm.seizu.venus(7) = getBoolean(attr03)
                                 Case "aug"
-                                    hm.seizu.venus.aug = getBoolean(attr03)
+                                    hm.seizu.venus(8) = getBoolean(attr03)
                                 Case "sep"
-                                    hm.seizu.venus.sep = getBoolean(attr03)
+                                    hm.seizu.venus(9) = getBoolean(attr03)
                                 Case "oct"
-                                    hm.seizu.venus.oct = getBoolean(attr03)
+                                    hm.seizu.venus(10) = getBoolean(attr03)
                                 Case "nov"
-                                    hm.seizu.venus.nov = getBoolean(attr03)
+                                    hm.seizu.venus(11) = getBoolean(attr03)
                                 Case "dec"
-                                    hm.seizu.venus.dec = getBoolean(attr03)
+                                    hm.seizu.venus(12) = getBoolean(attr03)
                                 Case "dec31"
-                                    hm.seizu.venus.dec31 = getBoolean(attr03)
+                                    hm.seizu.venus(13) = getBoolean(attr03)
                                 Case "width"
                                     hm.seizu.venus.width = Val(attr03) * mmToPx
                                 Case "color"        'colorは、２つある
@@ -530,31 +530,31 @@ Public Class Hbml
                                 Case "show"
                                     hm.seizu.mars.show = getBoolean(attr03)
                                 Case "jan"
-                                    hm.seizu.mars.jan = getBoolean(attr03)
+                                    hm.seizu.mars(1) = getBoolean(attr03)
                                 Case "feb"
-                                    hm.seizu.mars.feb = getBoolean(attr03)
+                                    hm.seizu.mars(2) = getBoolean(attr03)
                                 Case "mar"
-                                    hm.seizu.mars.mar = getBoolean(attr03)
+                                    hm.seizu.mars(3) = getBoolean(attr03)
                                 Case "apr"
-                                    hm.seizu.mars.apr = getBoolean(attr03)
+                                    hm.seizu.mars(4) = getBoolean(attr03)
                                 Case "may"
-                                    hm.seizu.mars.may = getBoolean(attr03)
+                                    hm.seizu.mars(5) = getBoolean(attr03)
                                 Case "jun"
-                                    hm.seizu.mars.jun = getBoolean(attr03)
+                                    hm.seizu.mars(6) = getBoolean(attr03)
                                 Case "jul"
-                                    hm.seizu.mars.jul = getBoolean(attr03)
+                                    hm.seizu.mars(7) = getBoolean(attr03)
                                 Case "aug"
-                                    hm.seizu.mars.aug = getBoolean(attr03)
+                                    hm.seizu.mars(8) = getBoolean(attr03)
                                 Case "sep"
-                                    hm.seizu.mars.sep = getBoolean(attr03)
+                                    hm.seizu.mars(9) = getBoolean(attr03)
                                 Case "oct"
-                                    hm.seizu.mars.oct = getBoolean(attr03)
+                                    hm.seizu.mars(10) = getBoolean(attr03)
                                 Case "nov"
-                                    hm.seizu.mars.nov = getBoolean(attr03)
+                                    hm.seizu.mars(11) = getBoolean(attr03)
                                 Case "dec"
-                                    hm.seizu.mars.dec = getBoolean(attr03)
+                                    hm.seizu.mars(12) = getBoolean(attr03)
                                 Case "dec31"
-                                    hm.seizu.mars.dec31 = getBoolean(attr03)
+                                    hm.seizu.mars(13) = getBoolean(attr03)
                                 Case "width"
                                     hm.seizu.mars.width = Val(attr03) * mmToPx
                                 Case "color"
@@ -568,31 +568,31 @@ Public Class Hbml
                                 Case "show"
                                     hm.seizu.jupiter.show = getBoolean(attr03)
                                 Case "jan"
-                                    hm.seizu.jupiter.jan = getBoolean(attr03)
+                                    hm.seizu.jupiter(1) = getBoolean(attr03)
                                 Case "feb"
-                                    hm.seizu.jupiter.feb = getBoolean(attr03)
+                                    hm.seizu.jupiter(2) = getBoolean(attr03)
                                 Case "mar"
-                                    hm.seizu.jupiter.mar = getBoolean(attr03)
+                                    hm.seizu.jupiter(3) = getBoolean(attr03)
                                 Case "apr"
-                                    hm.seizu.jupiter.apr = getBoolean(attr03)
+                                    hm.seizu.jupiter(4) = getBoolean(attr03)
                                 Case "may"
-                                    hm.seizu.jupiter.may = getBoolean(attr03)
+                                    hm.seizu.jupiter(5) = getBoolean(attr03)
                                 Case "jun"
-                                    hm.seizu.jupiter.jun = getBoolean(attr03)
+                                    hm.seizu.jupiter(6) = getBoolean(attr03)
                                 Case "jul"
-                                    hm.seizu.jupiter.jul = getBoolean(attr03)
+                                    hm.seizu.jupiter(7) = getBoolean(attr03)
                                 Case "aug"
-                                    hm.seizu.jupiter.aug = getBoolean(attr03)
+                                    hm.seizu.jupiter(8) = getBoolean(attr03)
                                 Case "sep"
-                                    hm.seizu.jupiter.sep = getBoolean(attr03)
+                                    hm.seizu.jupiter(9) = getBoolean(attr03)
                                 Case "oct"
-                                    hm.seizu.jupiter.oct = getBoolean(attr03)
+                                    hm.seizu.jupiter(10) = getBoolean(attr03)
                                 Case "nov"
-                                    hm.seizu.jupiter.nov = getBoolean(attr03)
+                                    hm.seizu.jupiter(11) = getBoolean(attr03)
                                 Case "dec"
-                                    hm.seizu.jupiter.dec = getBoolean(attr03)
+                                    hm.seizu.jupiter(12) = getBoolean(attr03)
                                 Case "dec31"
-                                    hm.seizu.jupiter.dec31 = getBoolean(attr03)
+                                    hm.seizu.jupiter(13) = getBoolean(attr03)
                                 Case "width"
                                     hm.seizu.jupiter.width = Val(attr03) * mmToPx
                                 Case "color"
@@ -606,31 +606,31 @@ Public Class Hbml
                                 Case "show"
                                     hm.seizu.saturn.show = getBoolean(attr03)
                                 Case "jan"
-                                    hm.seizu.saturn.jan = getBoolean(attr03)
+                                    hm.seizu.saturn(1) = getBoolean(attr03)
                                 Case "feb"
-                                    hm.seizu.saturn.feb = getBoolean(attr03)
+                                    hm.seizu.saturn(2) = getBoolean(attr03)
                                 Case "mar"
-                                    hm.seizu.saturn.mar = getBoolean(attr03)
+                                    hm.seizu.saturn(3) = getBoolean(attr03)
                                 Case "apr"
-                                    hm.seizu.saturn.apr = getBoolean(attr03)
+                                    hm.seizu.saturn(4) = getBoolean(attr03)
                                 Case "may"
-                                    hm.seizu.saturn.may = getBoolean(attr03)
+                                    hm.seizu.saturn(5) = getBoolean(attr03)
                                 Case "jun"
-                                    hm.seizu.saturn.jun = getBoolean(attr03)
+                                    hm.seizu.saturn(6) = getBoolean(attr03)
                                 Case "jul"
-                                    hm.seizu.saturn.jul = getBoolean(attr03)
+                                    hm.seizu.saturn(7) = getBoolean(attr03)
                                 Case "aug"
-                                    hm.seizu.saturn.aug = getBoolean(attr03)
+                                    hm.seizu.saturn(8) = getBoolean(attr03)
                                 Case "sep"
-                                    hm.seizu.saturn.sep = getBoolean(attr03)
+                                    hm.seizu.saturn(9) = getBoolean(attr03)
                                 Case "oct"
-                                    hm.seizu.saturn.oct = getBoolean(attr03)
+                                    hm.seizu.saturn(10) = getBoolean(attr03)
                                 Case "nov"
-                                    hm.seizu.saturn.nov = getBoolean(attr03)
+                                    hm.seizu.saturn(11) = getBoolean(attr03)
                                 Case "dec"
-                                    hm.seizu.saturn.dec = getBoolean(attr03)
+                                    hm.seizu.saturn(12) = getBoolean(attr03)
                                 Case "dec31"
-                                    hm.seizu.saturn.dec31 = getBoolean(attr03)
+                                    hm.seizu.saturn(13) = getBoolean(attr03)
                                 Case "width"
                                     hm.seizu.saturn.width = Val(attr03) * mmToPx
                                 Case "color"

@@ -1,0 +1,68 @@
+Public Class FormTests
+    <Fact>
+    Public Sub StartLoadsTheBuiltInSettingsAndThePlaceOfTheControls()
+        Dim f As Form1 = Start()
+        Dim m As Melleno = CType(Field(f, "myMelleno"), Melleno)
+        Assert.Equal("滋賀県", f.ComboBoxKen.SelectedItem)
+        Assert.Equal("大津市", m.location.shi)
+        Assert.Equal(35.0178, m.idoKeido.hokuiDo, 2)
+        Assert.Equal(Color.Navy.ToArgb(), m.seizu.color.ToArgb())
+        Assert.Equal("A4", m.paper)
+        Assert.Contains("ＭＳ ゴシック", f.ComboBoxFontSeiza.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+    End Sub
+
+    <Fact>
+    Public Sub NewAppliesTheSettingsFileOverTheControls()
+        Dim f As Form1 = Start()
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "alratra-new")
+        IO.Directory.CreateDirectory(dir)
+        IO.File.WriteAllText(IO.Path.Combine(dir, "melleno.ini"), Global.alratra.My.Resources.melleno_ini.Replace("color=Navy", "color=Black"))
+        Dim cwd As String = Environment.CurrentDirectory
+        Try
+            Environment.CurrentDirectory = dir
+            Run(f, "MenuButtonNew")
+        Finally
+            Environment.CurrentDirectory = cwd
+        End Try
+        Assert.Equal(Color.Black.ToArgb(), f.UsrConColorSeizu.selectedColor.ToArgb())
+    End Sub
+
+    <Fact>
+    Public Sub DrawTakesThePlaceAndPaperOfTheControls()
+        Dim f As Form1 = Start()
+        Dim m As Melleno = CType(Field(f, "myMelleno"), Melleno)
+        f.ComboBoxKen.SelectedItem = "北海道"
+        Assert.Equal("札幌市", f.ComboBoxShi.SelectedItem)
+        f.ComboBoxSeiya.SelectedItem = "A3の最大"
+        Run(f, "MenuButtonDraw")
+        Plate(m, 2)
+        Assert.Equal(43.06, m.mado.chihei.hokuiDo, 1)
+        Assert.Equal(141.35, m.mado.memori.tokeiDo, 1)
+        Assert.Equal("A3", m.paper)
+        Assert.Equal(CInt((296 - 8) * New Tani().mmToPx), m.zahyo.width)
+        f.ComboBox1.SelectedItem = "50%"
+        Assert.Equal(0.5F, m.zoom)
+        Assert.Equal(CInt(m.zahyo.width * 0.5 + 2), f.PictureBoxZenten.Width)
+    End Sub
+
+    <Fact>
+    Public Sub SpectrumNeedsFill()
+        Dim f As Form1 = Start()
+        f.CheckBoxKoseFill.Checked = False
+        f.CheckBoxSpectrum.Checked = True
+        Assert.True(f.CheckBoxKoseFill.Checked)
+        f.CheckBoxKoseFill.Checked = False
+        Assert.False(f.CheckBoxSpectrum.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub DocumentShowsTheReadme()
+        Dim f As Form1 = Start()
+        Run(f, "MenuButtonDoc")
+        Assert.Contains("星座早見盤", f.TextBoxDoc.Text)
+        Dim about As New AboutBox1()
+        about.Show()
+        Assert.True(about.Visible)
+        about.Close()
+    End Sub
+End Class
