@@ -1,0 +1,57 @@
+Public Class DrawingTests
+    Private Function Mouse(ByVal x As Integer, ByVal y As Integer) As MouseEventArgs
+        Return New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
+    End Function
+
+    <Fact>
+    Public Sub LinesAndTextsAreKeptBySaveAndOpenAndUndoneInTurn()
+        Dim f As Form1 = Start()
+        Dim m As Melleno = CType(Field(f, "myMelleno"), Melleno)
+        f.ComboBoxLineStyleOnBar.SelectedIndex = 3
+        Run(f, "MenuButtonLine")
+        Run(f, "PictureBoxZentenMado_MouseDown", f, Mouse(70, 35))
+        Run(f, "PictureBoxEntenMado_MouseUp", f, Mouse(140, 70))
+        Run(f, "MenuButtonLine")
+        Run(f, "MenuButtonText")
+        Run(f, "PictureBoxNanten_MouseDown", f, Mouse(70, 70))
+        f.TextBox3.Text = "夏の夜"
+        Run(f, "TextBox3_Click", f, Mouse(1, 1))
+        Assert.Equal(1, m.userLines.linesNum)
+        Assert.Equal(2, m.userLines.userLine(1).page)
+        Assert.Equal(New PointF(100, 50), m.userLines.userLine(1).p1)
+        Assert.Equal(3, m.userTexts.userText(1).page)
+
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "alratra-test.hbml")
+        Dim hb As Hbml = CType(Field(f, "myHbml"), Hbml)
+        hb.getParam(m)
+        hb.saveHbml(file)
+
+        Run(f, "MenuButtonUndo")
+        Assert.Equal(0, m.userTexts.textsNum)
+        Assert.Equal(1, m.userLines.linesNum)
+        Run(f, "MenuButtonUndo")
+        Assert.Equal(0, m.userLines.linesNum)
+
+        Dim g As Form1 = Start()
+        Dim m2 As Melleno = CType(Field(g, "myMelleno"), Melleno)
+        Dim hb2 As Hbml = CType(Field(g, "myHbml"), Hbml)
+        hb2.openHbml(IO.Path.GetTempPath(), "alratra-test.hbml")
+        hb2.setParam(CType(Field(g, "myOp"), Options), m2, CType(Field(g, "myLocations"), Locations))
+        Assert.Equal(1, m2.userLines.linesNum)
+        Assert.Equal(3, m2.userLines.userLine(1).style)
+        Assert.Equal(2, m2.userLines.userLine(1).page)
+        Assert.Equal("夏の夜", m2.userTexts.userText(1).text.Trim())
+        Assert.Equal(3, m2.userTexts.userText(1).page)
+    End Sub
+
+    <Fact>
+    Public Sub PressAndDragScrollsThePlate()
+        Dim f As Form1 = Start()
+        f.Show()
+        f.ComboBox1.SelectedItem = "200%"
+        Run(f, "PictureBoxZenten_MouseDown", f, Mouse(300, 300))
+        Run(f, "PictureBoxZenten_MouseMove", f, Mouse(260, 250))
+        Assert.Equal(New Point(-40, -50), f.PanelZenten.AutoScrollPosition)
+        f.Close()
+    End Sub
+End Class
