@@ -56,10 +56,12 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Public Sub DocumentShowsTheReadme()
+    Public Sub HelpShowsTheReadmeTheSupportAddressAndTheAboutBox()
         Dim f As Form1 = Start()
         Run(f, "MenuButtonDoc")
         Assert.Contains("星座早見盤", f.TextBoxDoc.Text)
+        Run(f, "HelpToolStripButton_Click", f, EventArgs.Empty)
+        Assert.Equal(CType(Field(f, "myOp"), Options).urlHome, f.ToolStripTextBoxAd.Text)
         Dim about As New AboutBox1()
         about.Show()
         Assert.True(about.Visible)
