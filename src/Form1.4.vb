@@ -569,6 +569,9 @@ Partial Public Class Form1
             ' Next_Page is only reset when the dialog is confirmed, so a cancelled dialog leaves
             ' the print state untouched.
             Next_Page = 1
+            ' Mono's PrintDialog and PrintPreviewControl leave their controllers on the document, so
+            ' a print after a preview went to the preview. The default one of .NET is set again.
+            PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController())
             PrintDocument1.Print()
         End If
     End Sub
@@ -585,6 +588,9 @@ Partial Public Class Form1
         ' Next_Page must be 1 before the preview builds its pages, or the run would start partway
         ' through or end at once.
         Next_Page = 1
+        ' Under Mono a preview after a print went to the printer: its preview control keeps a
+        ' controller it finds wrapped in a status dialog.
+        PrintDocument1.PrintController = New StandardPrintController()
         PrintPreviewDialog1.ShowDialog()
 
     End Sub
