@@ -1,0 +1,65 @@
+Public Class SkyTests
+    ''' <summary>
+    ''' A chart as Melleno builds it, on a grid of 800 × 800 with the disc radius 360.
+    ''' </summary>
+    Private Function Chart() As Melleno
+        Dim m As New Melleno()
+        m.zahyo.width = 800 : m.zahyo.height = 800
+        m.zahyo.x0 = 400 : m.zahyo.y0 = 400
+        m.zahyo.seiyaR = 360 : m.zahyo.wakuWidth = 30
+        Return m
+    End Function
+
+    Private Function Paint(ByVal part As Action(Of Graphics)) As Bitmap
+        Dim bmp As New Bitmap(800, 800)
+        Using g As Graphics = Graphics.FromImage(bmp)
+            g.Clear(Color.Black)
+            part(g)
+        End Using
+        Return bmp
+    End Function
+
+    Private Function At(ByVal m As Melleno, ByVal hr As Integer) As Point
+        Dim p As PointF = m.zahyo.toMelleno(m.seizu.koses(hr).sekkeiSekii)
+        Return New Point(CInt(p.X), CInt(p.Y))
+    End Function
+
+    <Fact>
+    Public Sub VegaIsPaintedWhereTheGridPutsItUpToTheMagnitudeLimitAndInItsSpectralColour()
+        Dim m As Melleno = Chart()
+        Dim k As Koses = m.seizu.koses
+        k.color = Color.Yellow : k.width = 10 : k.minTokyu = 6
+        Dim vega As Point = At(m, 7001)
+        Assert.Equal(18.6156, k(7001).sekkeiSekii.sekkeiJi, 3)
+        Assert.Equal(Color.Yellow.ToArgb(), Paint(Sub(g) k.draw(True, g, 1)).GetPixel(vega.X, vega.Y).ToArgb())
+        k.showSpectrum = True
+        Assert.Equal(Color.White.ToArgb(), Paint(Sub(g) k.draw(True, g, 1)).GetPixel(vega.X, vega.Y).ToArgb())
+        k.minTokyu = -1
+        Assert.Equal(Color.Black.ToArgb(), Paint(Sub(g) k.draw(True, g, 1)).GetPixel(vega.X, vega.Y).ToArgb())
+    End Sub
+
+    <Fact>
+    Public Sub TheSummerTriangleJoinsVegaAndAltair()
+        Dim m As Melleno = Chart()
+        Dim s As Seiza = m.seizu.seiza
+        s.show = False : s.KisetsuColor = Color.Red : s.KisetsuWidth = 3 : s.KisetsuStyle = 0
+        Dim a As Point = At(m, 7001), b As Point = At(m, 7557)
+        Dim bmp As Bitmap = Paint(Sub(g) s.draw(True, g, 1))
+        Assert.Equal(Color.Red.ToArgb(), bmp.GetPixel((a.X + b.X) \ 2, (a.Y + b.Y) \ 2).ToArgb())
+    End Sub
+
+    <Fact>
+    Public Sub TheMilkyWayStippleGrowsWithTheDensity()
+        Dim m As Melleno = Chart()
+        Dim w As Amanogawa = m.seizu.amanogawa
+        w.color = Color.White
+        Dim counts As New List(Of Integer)
+        For Each d As Integer In {1, 10}
+            w.mitsudo = d
+            Dim bmp As Bitmap = Paint(Sub(g) w.draw(True, g, 1))
+            counts.Add(CountIn(bmp, m.zahyo, Color.White, 0, 400))
+        Next
+        Assert.True(counts(0) > 100)
+        Assert.True(counts(1) > 3 * counts(0))
+    End Sub
+End Class
