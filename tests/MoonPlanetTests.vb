@@ -47,9 +47,7 @@ Public Class MoonPlanetTests
 
     <Fact>
     Public Sub MonthBoxesChooseThePlanetDatesAndOnlyAMonthChartHasTheMoon()
-        Dim m As New Melleno()
-        m.zahyo.width = 800 : m.zahyo.height = 800 : m.zahyo.x0 = 400 : m.zahyo.y0 = 400
-        m.zahyo.seiyaR = 360 : m.zahyo.wakuWidth = 30
+        Dim m As Melleno = Chart()
         m.year = 2025
         Dim v As Wakuse = m.seizu.venus
         v.show = True : v.color = Color.Magenta : v(1) = True : v(7) = False

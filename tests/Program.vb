@@ -21,6 +21,17 @@ Public Module Program
     End Function
 
     ''' <summary>
+    ''' A chart as Melleno builds it, on a grid of 800 × 800 with the disc radius 360.
+    ''' </summary>
+    Public Function Chart() As Melleno
+        Dim m As New Melleno()
+        m.zahyo.width = 800 : m.zahyo.height = 800
+        m.zahyo.x0 = 400 : m.zahyo.y0 = 400
+        m.zahyo.seiyaR = 360 : m.zahyo.wakuWidth = 30
+        Return m
+    End Function
+
+    ''' <summary>
     ''' One plate of the chart as Form1 paints it: zenten chart 1, zenten window 2, nanten chart 3,
     ''' nanten window 4.
     ''' </summary>

@@ -1,15 +1,4 @@
 Public Class SkyTests
-    ''' <summary>
-    ''' A chart as Melleno builds it, on a grid of 800 × 800 with the disc radius 360.
-    ''' </summary>
-    Private Function Chart() As Melleno
-        Dim m As New Melleno()
-        m.zahyo.width = 800 : m.zahyo.height = 800
-        m.zahyo.x0 = 400 : m.zahyo.y0 = 400
-        m.zahyo.seiyaR = 360 : m.zahyo.wakuWidth = 30
-        Return m
-    End Function
-
     Private Function Paint(ByVal part As Action(Of Graphics)) As Bitmap
         Dim bmp As New Bitmap(800, 800)
         Using g As Graphics = Graphics.FromImage(bmp)
