@@ -913,7 +913,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxZenten.Click
-        PictureBoxZenten.Select()
+        If Not F_BtnDrawText Then PictureBoxZenten.Select()
 
     End Sub
 

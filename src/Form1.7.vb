@@ -132,7 +132,7 @@ Partial Public Class Form1
             ComboBoxMonth.SelectedItem = myMelleno.month.ToString
         End If
 
-        CheckBoxSaturn.Checked = myMelleno.seizu.koses.showSpectrum
+        CheckBoxSpectrum.Checked = myMelleno.seizu.koses.showSpectrum
         CheckBoxKoseFill.Checked = myMelleno.seizu.koses.fill
 
 
@@ -279,6 +279,11 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub NumericUpDownWakuWidth_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownWakuWidth.ValueChanged
         setPrmSeiyaWakuWidth()
+    End Sub
+
+    Private Sub NumericUpDownSeiyaR_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownSeiyaR.ValueChanged
+        ' The radius is read only in 「cmで指定」; the paper sizes derive it.
+        If ComboBoxSeiya.SelectedItem = "cmで指定" Then setPrmSeiyaWakuWidth()
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged

@@ -355,6 +355,8 @@ Public Class Hbml
                                 kenNum = lc.getKenNum(prefValue)
                                 shiNum = lc.getShiNum(prefValue, cityValue)
                                 hm.location = lc(kenNum, shiNum)
+                                Dim kd As Tenmon.stcIdoKeidoZahyo : kd.setValue(lc.tokeiDo(kenNum, shiNum), lc.hokuiDo(kenNum, shiNum))
+                                hm.idoKeido = kd
                             End If
                         Case "date"             '表示日設定　dateタグ
                             ' An empty value leaves year or month unchanged. CInt throws on a

@@ -173,9 +173,9 @@ Public Class UserLines
                     Case 0 : myPen.DashStyle = System.Drawing.Drawing2D.DashStyle.Solid
                     Case 1 : myPen.DashStyle = Drawing2D.DashStyle.Dot
                     Case 2 : myPen.DashStyle = Drawing2D.DashStyle.Dash
-                    Case 3 : myPen.DashStyle = Drawing2D.DashStyle.Solid : myPen.EndCap = Drawing2D.LineCap.ArrowAnchor
-                    Case 4 : myPen.DashStyle = Drawing2D.DashStyle.Dot : myPen.EndCap = Drawing2D.LineCap.ArrowAnchor
-                    Case 5 : myPen.DashStyle = Drawing2D.DashStyle.Dash : myPen.EndCap = Drawing2D.LineCap.ArrowAnchor
+                    Case 3 : myPen.DashStyle = Drawing2D.DashStyle.Solid : myPen.CustomEndCap = New Drawing2D.AdjustableArrowCap(4, 4)
+                    Case 4 : myPen.DashStyle = Drawing2D.DashStyle.Dot : myPen.CustomEndCap = New Drawing2D.AdjustableArrowCap(4, 4)
+                    Case 5 : myPen.DashStyle = Drawing2D.DashStyle.Dash : myPen.CustomEndCap = New Drawing2D.AdjustableArrowCap(4, 4)
                 End Select
                 ''デバイスに従った線の描画
                 intX1 = myUserLine(n).p1.X * zoom

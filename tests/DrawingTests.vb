@@ -45,6 +45,42 @@ Public Class DrawingTests
     End Sub
 
     <Fact>
+    Public Sub AnArrowLineHasAHeadAtItsEnd()
+        Dim counts As New List(Of Integer)
+        For Each style As Integer In {0, 3}
+            Dim m As Melleno = Chart()
+            Dim ln As New UserLine()
+            ln.page = 1 : ln.p1 = New PointF(100, 100) : ln.p2 = New PointF(200, 100)
+            ln.color = Color.Red : ln.width = 2 : ln.style = style
+            m.userLines.addLine(ln)
+            Dim bmp As New Bitmap(300, 200)
+            Using g As Graphics = Graphics.FromImage(bmp)
+                m.userLines.draw(1, g, 1)
+            End Using
+            Dim n As Integer = 0
+            For x As Integer = 180 To 200
+                For y As Integer = 90 To 110
+                    If Math.Abs(y - 100) >= 3 AndAlso bmp.GetPixel(x, y).ToArgb() = Color.Red.ToArgb() Then n += 1
+                Next
+            Next
+            counts.Add(n)
+        Next
+        Assert.Equal(0, counts(0))
+        Assert.True(counts(1) > 5)
+    End Sub
+
+    <Fact>
+    Public Sub TheTextBoxKeepsTheFocusAfterAClickOnTheZentenChart()
+        Dim f As Form1 = Start()
+        f.Show()
+        Run(f, "MenuButtonText")
+        Run(f, "PictureBoxZenten_MouseDown", f, Mouse(50, 50))
+        Run(f, "PictureBox1_Click", f, EventArgs.Empty)
+        Assert.True(f.TextBox1.Focused)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub PressAndDragScrollsThePlate()
         Dim f As Form1 = Start()
         f.Show()

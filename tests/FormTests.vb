@@ -16,7 +16,7 @@ Public Class FormTests
         Dim f As Form1 = Start()
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "alratra-new")
         IO.Directory.CreateDirectory(dir)
-        IO.File.WriteAllText(IO.Path.Combine(dir, "melleno.ini"), Global.alratra.My.Resources.melleno_ini.Replace("color=Navy", "color=Black"))
+        IO.File.WriteAllText(IO.Path.Combine(dir, "melleno.ini"), Global.alratra.My.Resources.melleno_ini.Replace("color=Navy", "color=Black").Replace("spectrum=False", "spectrum=True"))
         Dim cwd As String = Environment.CurrentDirectory
         Try
             Environment.CurrentDirectory = dir
@@ -25,6 +25,22 @@ Public Class FormTests
             Environment.CurrentDirectory = cwd
         End Try
         Assert.Equal(Color.Black.ToArgb(), f.UsrConColorSeizu.selectedColor.ToArgb())
+        Assert.True(f.CheckBoxSpectrum.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub OpenGivesTheWindowOfThePlaceInTheFile()
+        Dim f As Form1 = Start()
+        Dim m As Melleno = CType(Field(f, "myMelleno"), Melleno)
+        Dim hb As Hbml = CType(Field(f, "myHbml"), Hbml)
+        IO.File.WriteAllText(IO.Path.Combine(IO.Path.GetTempPath(), "alratra-place.hbml"), Global.alratra.My.Resources.melleno_ini.Replace("pref=滋賀県 city=大津市", "pref=北海道 city=札幌市"))
+        hb.openHbml(IO.Path.GetTempPath(), "alratra-place.hbml")
+        hb.setParam(CType(Field(f, "myOp"), Options), m, CType(Field(f, "myLocations"), Locations))
+        Run(f, "setCntrl")
+        Plate(m, 2)
+        Assert.Equal("札幌市", f.ComboBoxShi.SelectedItem)
+        Assert.Equal(43.06, m.mado.chihei.hokuiDo, 1)
+        Assert.Equal(141.35, m.mado.memori.tokeiDo, 1)
     End Sub
 
     <Fact>
@@ -43,6 +59,18 @@ Public Class FormTests
         f.ComboBox1.SelectedItem = "50%"
         Assert.Equal(0.5F, m.zoom)
         Assert.Equal(CInt(m.zahyo.width * 0.5 + 2), f.PictureBoxZenten.Width)
+    End Sub
+
+    <Fact>
+    Public Sub TheRadiusInCentimetresSizesThePlate()
+        Dim f As Form1 = Start()
+        Dim m As Melleno = CType(Field(f, "myMelleno"), Melleno)
+        Dim t As New Tani()
+        f.ComboBoxSeiya.SelectedItem = "cmで指定"
+        f.NumericUpDownWakuWidth.Value = 20
+        f.NumericUpDownSeiyaR.Value = 60
+        Run(f, "MenuButtonDraw")
+        Assert.Equal((CInt(60 * t.mmToPx) + CInt(20 * t.mmToPx)) * 2, m.zahyo.width)
     End Sub
 
     <Fact>
