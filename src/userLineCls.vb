@@ -173,9 +173,9 @@ Public Class UserLines
                     Case 0 : myPen.DashStyle = System.Drawing.Drawing2D.DashStyle.Solid
                     Case 1 : myPen.DashStyle = Drawing2D.DashStyle.Dot
                     Case 2 : myPen.DashStyle = Drawing2D.DashStyle.Dash
-                    Case 3 : myPen.DashStyle = Drawing2D.DashStyle.Solid : myPen.CustomEndCap = New Drawing2D.AdjustableArrowCap(4, 4)
-                    Case 4 : myPen.DashStyle = Drawing2D.DashStyle.Dot : myPen.CustomEndCap = New Drawing2D.AdjustableArrowCap(4, 4)
-                    Case 5 : myPen.DashStyle = Drawing2D.DashStyle.Dash : myPen.CustomEndCap = New Drawing2D.AdjustableArrowCap(4, 4)
+                    Case 3 : myPen.DashStyle = Drawing2D.DashStyle.Solid
+                    Case 4 : myPen.DashStyle = Drawing2D.DashStyle.Dot
+                    Case 5 : myPen.DashStyle = Drawing2D.DashStyle.Dash
                 End Select
                 ''デバイスに従った線の描画
                 intX1 = myUserLine(n).p1.X * zoom
@@ -183,6 +183,13 @@ Public Class UserLines
                 intX2 = myUserLine(n).p2.X * zoom
                 intY2 = myUserLine(n).p2.Y * zoom
                 g.DrawLine(myPen, intX1, intY1, intX2, intY2)
+                ' libgdiplus draws no LineCap.ArrowAnchor and puts a custom cap off its place on
+                ' paper, so the head of styles 3 to 5 is filled here.
+                If myUserLine(n).style >= 3 And myUserLine(n).style <= 5 Then
+                    Dim a As Double = Math.Atan2(intY2 - intY1, intX2 - intX1)
+                    Dim s As Double = 4 * myPen.Width
+                    g.FillPolygon(New SolidBrush(myPen.Color), New PointF() {New PointF(intX2, intY2), New PointF(intX2 - s * Math.Cos(a - 0.5), intY2 - s * Math.Sin(a - 0.5)), New PointF(intX2 - s * Math.Cos(a + 0.5), intY2 - s * Math.Sin(a + 0.5))})
+                End If
             End If
         Next
     End Sub

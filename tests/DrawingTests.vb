@@ -60,7 +60,7 @@ Public Class DrawingTests
             Dim n As Integer = 0
             For x As Integer = 180 To 200
                 For y As Integer = 90 To 110
-                    If Math.Abs(y - 100) >= 3 AndAlso bmp.GetPixel(x, y).ToArgb() = Color.Red.ToArgb() Then n += 1
+                    If Math.Abs(y - 100) >= 2 AndAlso bmp.GetPixel(x, y).ToArgb() = Color.Red.ToArgb() Then n += 1
                 Next
             Next
             counts.Add(n)
