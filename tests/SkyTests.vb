@@ -22,7 +22,10 @@ Public Class SkyTests
         Assert.Equal(18.6156, k(7001).sekkeiSekii.sekkeiJi, 3)
         Assert.Equal(Color.Yellow.ToArgb(), Paint(Sub(g) k.draw(True, g, 1)).GetPixel(vega.X, vega.Y).ToArgb())
         k.showSpectrum = True
-        Assert.Equal(Color.White.ToArgb(), Paint(Sub(g) k.draw(True, g, 1)).GetPixel(vega.X, vega.Y).ToArgb())
+        Dim bmp As Bitmap = Paint(Sub(g) k.draw(True, g, 1))
+        Assert.Equal(Color.White.ToArgb(), bmp.GetPixel(vega.X, vega.Y).ToArgb())
+        Dim capella As Point = At(m, 1708)
+        Assert.Equal(k.spectrumColor("G").ToArgb(), bmp.GetPixel(capella.X, capella.Y).ToArgb())
         k.minTokyu = -1
         Assert.Equal(Color.Black.ToArgb(), Paint(Sub(g) k.draw(True, g, 1)).GetPixel(vega.X, vega.Y).ToArgb())
     End Sub
