@@ -41,6 +41,29 @@ Public Class SkyTests
     End Sub
 
     <Fact>
+    Public Sub OrionsNameLiesOnItsFigure()
+        Dim m As Melleno = Chart()
+        Dim n As Names = m.seizu.names
+        n.seizaFontColor = Color.White
+        For k As Integer = 1 To n.nameN
+            If n(k).name <> "オリオン座" Then n(k).type = 9
+        Next
+        Dim bmp As Bitmap = Paint(Sub(g) n.draw(True, g, 1))
+        Dim figure() As Point = {2061, 1879, 1790, 1852, 1713, 2004, 1948, 2124, 2199, 2159, 2135, 2220, 1543, 1570, 1544, 1552, 1567, 1601}.Select(Function(hr) At(m, hr)).ToArray()
+        Dim box As Rectangle = Rectangle.FromLTRB(figure.Min(Function(p) p.X), figure.Min(Function(p) p.Y), figure.Max(Function(p) p.X), figure.Max(Function(p) p.Y))
+        Dim inside As Integer = 0, outside As Integer = 0
+        For y As Integer = 0 To bmp.Height - 1
+            For x As Integer = 0 To bmp.Width - 1
+                If bmp.GetPixel(x, y).ToArgb() <> Color.Black.ToArgb() Then
+                    If box.Contains(x, y) Then inside += 1 Else outside += 1
+                End If
+            Next
+        Next
+        Assert.True(inside > 10)
+        Assert.Equal(0, outside)
+    End Sub
+
+    <Fact>
     Public Sub TheMilkyWayStippleGrowsWithTheDensity()
         Dim m As Melleno = Chart()
         Dim w As Amanogawa = m.seizu.amanogawa
