@@ -72,6 +72,12 @@ Partial Public Class Form1
         paper = myMelleno.paper
         paper = paper.Trim()
         paper = paper.ToUpper()
+        ' The radius and frame width are stored in pixels and shown in millimetres. A value outside
+        ' the control's range is skipped by setUDValue. Both boxes are set first, from the values
+        ' kept here, because their change and the paper item's recompute the chart from the boxes.
+        Dim seiyaR As Integer = myMelleno.zahyo.seiyaR
+        setUDValue(NumericUpDownWakuWidth, myMelleno.zahyo.wakuWidth * pxTomm)
+        setUDValue(NumericUpDownSeiyaR, seiyaR * pxTomm)
         ' The value is trimmed and upper-cased first so that " a4" still matches "A4". Any other
         ' value, including an empty one, selects the centimetre entry. The item strings must match
         ' the combo's item text exactly.
@@ -91,10 +97,6 @@ Partial Public Class Form1
         ' Runs after the paper item is set so that it sees the new selection. Setting SelectedItem
         ' above also raises ComboBoxSeiya_SelectedIndexChanged, which calls this as well.
         setPrmSeiyaWakuWidth()
-
-        ' The radius is stored in pixels and shown in millimetres. A value outside the control's
-        ' range is skipped by setUDValue.
-        setUDValue(NumericUpDownSeiyaR, myMelleno.zahyo.seiyaR * pxTomm)
 
         ' getKenNum is 1-based and the combo is 0-based. A return of 0 gives -1, which clears the
         ' selection. Changing this index raises ComboBoxKen_SelectedIndexChanged, which rebuilds
@@ -116,10 +118,6 @@ Partial Public Class Form1
         sLocation = sLocation.Replace("′", "分")
         sLocation = sLocation.Replace("″", "秒")
         Label1.Text = sLocation
-
-        ' Setting this value raises NumericUpDownWakuWidth_ValueChanged, which calls
-        ' setPrmSeiyaWakuWidth again.
-        setUDValue(NumericUpDownWakuWidth, myMelleno.zahyo.wakuWidth * pxTomm)
 
         ' The magnitude limit is shown as stored, with no unit conversion.
         setUDValue(NumericUpDownTokyu, myMelleno.seizu.koses.minTokyu)

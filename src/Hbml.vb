@@ -123,7 +123,7 @@ Public Class Hbml
         strHbml = strHbml & "   <date year=" & hm.year.ToString & " month=" & hm.month.ToString & " />" & vbCrLf
         strHbml = strHbml & " </watcher>" & vbCrLf
         '星座早見盤部分
-        strHbml = strHbml & " <field paper=" & hm.paper & " width=" & Int((hm.zahyo.seiyaR * pxTomm) + 0.1).ToString & " color=" & toHtmlColor(hm.seizu.color) & " >" & vbCrLf
+        strHbml = strHbml & " <field paper=""" & hm.paper & """ width=" & Int((hm.zahyo.seiyaR * pxTomm) + 0.1).ToString & " color=" & toHtmlColor(hm.seizu.color) & " >" & vbCrLf
         '星
         strHbml = strHbml & "   <stars color=" & toHtmlColor(hm.seizu.koses.color) & " minmag=" & hm.seizu.koses.minTokyu.ToString & " width=" & Int((hm.seizu.koses.width * pxTomm) + 0.1).ToString & " fill=" & hm.seizu.koses.fill.ToString & " lineWidth=" & hm.seizu.koses.lineWidth.ToString & " spectrum=" & hm.seizu.koses.showSpectrum.ToString & " O=" & toHtmlColor(hm.seizu.koses.spectrumColor("O")) & " B=" & toHtmlColor(hm.seizu.koses.spectrumColor("B")) & " A=" & toHtmlColor(hm.seizu.koses.spectrumColor("A")) & " F=" & toHtmlColor(hm.seizu.koses.spectrumColor("F")) & " G=" & toHtmlColor(hm.seizu.koses.spectrumColor("G")) & " K=" & toHtmlColor(hm.seizu.koses.spectrumColor("K")) & " M=" & toHtmlColor(hm.seizu.koses.spectrumColor("M")) & " />" & vbCrLf
         '星座

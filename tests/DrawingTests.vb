@@ -21,6 +21,8 @@ Public Class DrawingTests
         Assert.Equal(New PointF(100, 50), m.userLines.userLine(1).p1)
         Assert.Equal(3, m.userTexts.userText(1).page)
 
+        f.ComboBoxSeiya.SelectedItem = "cmで指定"
+        f.NumericUpDownSeiyaR.Value = 60
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "alratra-test.hbml")
         Dim hb As Hbml = CType(Field(f, "myHbml"), Hbml)
         hb.getParam(m)
@@ -42,6 +44,7 @@ Public Class DrawingTests
         Assert.Equal(2, m2.userLines.userLine(1).page)
         Assert.Equal("夏の夜", m2.userTexts.userText(1).text.Trim())
         Assert.Equal(3, m2.userTexts.userText(1).page)
+        Assert.Equal(m.zahyo.seiyaR, m2.zahyo.seiyaR)
     End Sub
 
     <Fact>

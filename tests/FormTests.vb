@@ -33,7 +33,7 @@ Public Class FormTests
         Dim f As Form1 = Start()
         Dim m As Melleno = CType(Field(f, "myMelleno"), Melleno)
         Dim hb As Hbml = CType(Field(f, "myHbml"), Hbml)
-        IO.File.WriteAllText(IO.Path.Combine(IO.Path.GetTempPath(), "alratra-place.hbml"), Global.alratra.My.Resources.melleno_ini.Replace("pref=滋賀県 city=大津市", "pref=北海道 city=札幌市"))
+        IO.File.WriteAllText(IO.Path.Combine(IO.Path.GetTempPath(), "alratra-place.hbml"), Global.alratra.My.Resources.melleno_ini.Replace("pref=滋賀県 city=大津市", "pref=北海道 city=札幌市").Replace("paper=A4 width=90", "paper="""" width=60").Replace("scale width=10", "scale width=20"))
         hb.openHbml(IO.Path.GetTempPath(), "alratra-place.hbml")
         hb.setParam(CType(Field(f, "myOp"), Options), m, CType(Field(f, "myLocations"), Locations))
         Run(f, "setCntrl")
@@ -41,6 +41,8 @@ Public Class FormTests
         Assert.Equal("札幌市", f.ComboBoxShi.SelectedItem)
         Assert.Equal(43.06, m.mado.chihei.hokuiDo, 1)
         Assert.Equal(141.35, m.mado.memori.tokeiDo, 1)
+        Assert.Equal(CInt(60 * New Tani().mmToPx), m.zahyo.seiyaR)
+        Assert.Equal(CInt(20 * New Tani().mmToPx), m.zahyo.wakuWidth)
     End Sub
 
     <Fact>
