@@ -526,10 +526,10 @@ Public Class Chujis
     '中磁石追加
     Public Sub addChuji(ByVal chuji As Chuji)
 
-        ' Slot 0 is never filled because the count is raised first, so items sit in 1 to chujiNum
-        ' and at most 100 fit; a 101st add raises IndexOutOfRangeException.
+        ' Slot 0 is never filled, so items sit in 1 to chujiNum and at most 100 fit; a 101st add
+        ' raises IndexOutOfRangeException before the count is raised.
+        CChuji(intChujiNum + 1) = New Chuji
         intChujiNum += 1
-        CChuji(intChujiNum) = New Chuji
         ' The caller's object itself is stored, and its image and size are overwritten with the
         ' shared image.
         CChuji(intChujiNum) = chuji
@@ -566,9 +566,10 @@ Public Class Chujis
     End Sub
 
     Public Function Clone() As Chujis
-        ' Shallow copy: the clone shares the CChuji array, so adds and undos on either one change
-        ' slots the other sees, while each keeps its own count.
+        ' The clone gets its own copy of the CChuji array, so adds and undos on either one leave
+        ' the other's slots as they were; the Chuji items themselves are shared.
         Clone = CType(MemberwiseClone, Chujis)
+        Clone.CChuji = CType(CChuji.Clone(), Chuji())
     End Function
 
 End Class

@@ -197,7 +197,7 @@ Partial Public Class Form1
         Dim g As Graphics = PanelZentenMadoKage.CreateGraphics
         Dim p As New Point(PanelZentenMadoKage.Width, 0)
         Dim srp As New Point(p.X, p.Y)
-        Dim erp As New Point(PanelZentenMadoKage.Width, PanelZentenKage.Height + 30)
+        Dim erp As New Point(PanelZentenMadoKage.Width, PanelZentenMadoKage.Height + 30)
 
         brush = New System.Drawing.Drawing2D.LinearGradientBrush(srp, erp, Color.Black, Color.Silver)
         g.FillRectangle(brush, _
@@ -210,7 +210,7 @@ Partial Public Class Form1
         Dim g As Graphics = PanelNantenKage.CreateGraphics
         Dim p As New Point(PanelNantenKage.Width, 0)
         Dim srp As New Point(p.X, p.Y)
-        Dim erp As New Point(PanelNantenKage.Width, PanelZentenKage.Height + 30)
+        Dim erp As New Point(PanelNantenKage.Width, PanelNantenKage.Height + 30)
 
         brush = New System.Drawing.Drawing2D.LinearGradientBrush(srp, erp, Color.Black, Color.Silver)
         g.FillRectangle(brush, _
@@ -223,12 +223,16 @@ Partial Public Class Form1
         Dim g As Graphics = PanelNantenMadoKage.CreateGraphics
         Dim p As New Point(PanelNantenMadoKage.Width, 0)
         Dim srp As New Point(p.X, p.Y)
-        Dim erp As New Point(PanelNantenMadoKage.Width, PanelZentenKage.Height + 30)
+        Dim erp As New Point(PanelNantenMadoKage.Width, PanelNantenMadoKage.Height + 30)
 
         brush = New System.Drawing.Drawing2D.LinearGradientBrush(srp, erp, Color.Black, Color.Silver)
         g.FillRectangle(brush, _
          0, 0, PanelNantenMadoKage.Width, PanelNantenMadoKage.Height)
 
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        Next_Page = 1
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
@@ -242,9 +246,8 @@ Partial Public Class Form1
         '印刷範囲が一部で、Next_Pageが初期状態(=1)ならば
         If PrintDocument1.PrinterSettings.PrintRange = System.Drawing.Printing.PrintRange.SomePages Then
 
-            ' Next_Page is 1 only at the start of a run (set by MenuButtonPrint and
-            ' MenuButtonView), so a page range moves the start only once. For example, From 2 To 3
-            ' sets Next_Page to 2 here.
+            ' Next_Page is 1 only at the start of a run (set in BeginPrint), so a page range moves
+            ' the start only once. For example, From 2 To 3 sets Next_Page to 2 here.
             If Next_Page = 1 Then
                 Next_Page = PrintDocument1.PrinterSettings.FromPage
             End If
@@ -255,8 +258,8 @@ Partial Public Class Form1
         If Next_Page = 4 Then
             myMelleno.drawNantenMado(e.Graphics)
             e.HasMorePages = False
-            ' Resetting to 0 marks the run as finished. A new run must set Next_Page to 1 again
-            ' before Print or ShowDialog.
+            ' Resetting to 0 marks the run as finished. Every new run, one started from the preview
+            ' window too, sets Next_Page to 1 again in BeginPrint.
             Next_Page = 0
         ElseIf Next_Page = 3 Then
 
@@ -386,9 +389,8 @@ Partial Public Class Form1
 
     Private Sub ToolStripButtonGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonGo.Click
         Dim url As String = ToolStripTextBoxAd.Text
-        ' New Uri throws on text that is not an absolute address, so the address box must hold a
-        ' full URL.
-        WebBrowser1.Url = New Uri(url)
+        ' UriBuilder takes an address without a scheme as http, e.g. www.example.com.
+        WebBrowser1.Url = New UriBuilder(url).Uri
 
     End Sub
 
@@ -555,6 +557,9 @@ Partial Public Class Form1
 
         setPictureBox()
         PictureBoxZenten.Invalidate()
+        PictureBoxZentenMado.Invalidate()
+        PictureBoxNanten.Invalidate()
+        PictureBoxNantenMado.Invalidate()
 
 
     End Sub
@@ -639,7 +644,7 @@ Partial Public Class Form1
             ' Taking the name out of the full path leaves the folder with its trailing backslash.
             ' For example, C:\data\a.hbml gives C:\data\, which is passed to openHbml ahead of the
             ' name.
-            Dim strPath As String = OpenFileDialog1.FileName.Replace(strHbml, "")
+            Dim strPath As String = OpenFileDialog1.FileName.Substring(0, OpenFileDialog1.FileName.Length - strHbml.Length)
 
             myHbml.openHbml(strPath, strHbml)
             myHbml.setParam(myOp, myMelleno, myLocations)

@@ -330,6 +330,8 @@ Partial Public Class Form1
         ''表示の大きさ
         myMelleno.mado.memori.fontSizeJi = CType(NumericUpDownSizeJi.Value * ptToPx, Integer)
         myMelleno.mado.memori.fontSizeFun = CType(NumericUpDownSizeFun.Value * ptToPx, Integer)
+        ' The time ring has one font for its hours and minutes: the hour combo's.
+        myMelleno.mado.memori.fontName = CType(ComboBoxFontJi.SelectedItem, String)
 
         myMelleno.mado.fontSizeL = CType(NumericUpDownSizeL.Value * ptToPx, Integer)
         myMelleno.mado.fontSizeM = CType(NumericUpDownSizeM.Value * ptToPx, Integer)

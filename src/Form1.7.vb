@@ -148,10 +148,10 @@ Partial Public Class Form1
         CheckBoxMars.Checked = myMelleno.seizu.mars.show
         CheckBoxJupiter.Checked = myMelleno.seizu.jupiter.show
         CheckBoxSaturn.Checked = myMelleno.seizu.saturn.show
-        CheckBoxKosemei.Checked = myMelleno.seizu.venus.nameShow
-        CheckBoxKosemei.Checked = myMelleno.seizu.mars.nameShow
-        CheckBoxKosemei.Checked = myMelleno.seizu.jupiter.nameShow
-        CheckBoxKosemei.Checked = myMelleno.seizu.saturn.nameShow
+        myMelleno.seizu.venus.nameShow = CheckBoxKosemei.Checked
+        myMelleno.seizu.mars.nameShow = CheckBoxKosemei.Checked
+        myMelleno.seizu.jupiter.nameShow = CheckBoxKosemei.Checked
+        myMelleno.seizu.saturn.nameShow = CheckBoxKosemei.Checked
 
         CheckBoxKodo.Checked = myMelleno.seizu.koudou.show
         CheckBoxSekido.Checked = myMelleno.seizu.sekidou.show
@@ -200,6 +200,10 @@ Partial Public Class Form1
         setUDValue(NumericUpDownSizeFun, myMelleno.mado.memori.fontSizeFun * pxToPt)
         setUDValue(NumericUpDownSizeGatsu, myMelleno.seizu.memori.fontSizeGatsu * pxToPt)
         setUDValue(NumericUpDownSizeNichi, myMelleno.seizu.memori.fontSizeNichi * pxToPt)
+        ComboBoxFontJi.SelectedItem = myMelleno.mado.memori.fontName
+        ComboBoxFontFun.SelectedItem = myMelleno.mado.memori.fontName
+        ComboBoxFontGatsu.SelectedItem = myMelleno.seizu.memori.fontNameGatsu
+        ComboBoxFontNichi.SelectedItem = myMelleno.seizu.memori.fontNameNichi
         ComboBoxFontHoui.SelectedItem = myMelleno.mado.chihei.fontName
         ComboBoxFontL.SelectedItem = myMelleno.mado.fontNameL
         ComboBoxFontM.SelectedItem = myMelleno.mado.fontNameM
@@ -207,8 +211,8 @@ Partial Public Class Form1
 
         setUDValue(NumericUpDownWidthSeiza, myMelleno.seizu.seiza.width)
         setUDValue(NumericUpDownWidthKisetsu, myMelleno.seizu.seiza.KisetsuWidth)
-        setUDValue(NumericUpDownWidthSekido, myMelleno.seizu.koudou.width)
-        setUDValue(NumericUpDownWidthKodo, myMelleno.seizu.sekidou.width)
+        setUDValue(NumericUpDownWidthSekido, myMelleno.seizu.sekidou.width)
+        setUDValue(NumericUpDownWidthKodo, myMelleno.seizu.koudou.width)
         setUDValue(NumericUpDownWidthSekkeiSekii, myMelleno.seizu.sekkei.width)
 
         ' The stored style number is used directly as the item index. It must stay below each
@@ -312,9 +316,8 @@ Partial Public Class Form1
         For col = 1 To iMax
             ComboBoxShi.Items.Add(myLocations.shi(iKen, col))
         Next col
-        ' This requires at least one city in the row. With zero cities the list is empty and index
-        ' 0 is out of range.
-        ComboBoxShi.SelectedIndex = 0
+        ' With no prefecture selected (index -1) the row has no cities and the list stays empty.
+        If iMax > 0 Then ComboBoxShi.SelectedIndex = 0
         PictureBoxZenten.Select()
     End Sub
 

@@ -135,7 +135,7 @@ Public Class Hbml
         '赤道
         strHbml = strHbml & "   <sekido show=" & hm.seizu.sekidou.show.ToString & " color=" & toHtmlColor(hm.seizu.sekidou.color) & " width=" & hm.seizu.sekidou.width.ToString & " style=" & toLineStyle(hm.seizu.sekidou.style) & " />" & vbCrLf
         '黄道
-        strHbml = strHbml & "   <kodo show=" & hm.seizu.koudou.show.ToString & " color=" & toHtmlColor(hm.seizu.koudou.color) & " width=" & hm.seizu.sekii.width.ToString & " style=" & toLineStyle(hm.seizu.koudou.style) & " />" & vbCrLf
+        strHbml = strHbml & "   <kodo show=" & hm.seizu.koudou.show.ToString & " color=" & toHtmlColor(hm.seizu.koudou.color) & " width=" & hm.seizu.koudou.width.ToString & " style=" & toLineStyle(hm.seizu.koudou.style) & " />" & vbCrLf
         '設計線
         strHbml = strHbml & "   <sekkei show=" & hm.seizu.sekkei.show.ToString & " color=" & toHtmlColor(hm.seizu.sekkei.color) & " width=" & hm.seizu.sekkei.width.ToString & " style=" & toLineStyle(hm.seizu.sekkei.style) & " />" & vbCrLf
         '四季線
@@ -457,6 +457,8 @@ Public Class Hbml
                                     hm.seizu.sekkei.color = getColor(attr03)
                                 Case "style"
                                     hm.seizu.sekkei.style = getStyle(attr03)
+                                Case "width"
+                                    hm.seizu.sekkei.width = Val(attr03)
                                 Case Else
                             End Select
                         Case "sekii"     '　四季線、設定
@@ -467,6 +469,8 @@ Public Class Hbml
                                     hm.seizu.sekii.color = getColor(attr03)
                                 Case "style"
                                     hm.seizu.sekii.style = getStyle(attr03)
+                                Case "width"
+                                    hm.seizu.sekii.width = Val(attr03)
                             End Select
                         Case "sekido"     '  赤道、設定
                             Select Case attr02.ToLower
@@ -476,6 +480,8 @@ Public Class Hbml
                                     hm.seizu.sekidou.color = getColor(attr03)
                                 Case "style"
                                     hm.seizu.sekidou.style = getStyle(attr03)
+                                Case "width"
+                                    hm.seizu.sekidou.width = Val(attr03)
                             End Select
                         Case "kodo"       ' 黄道、　設定
                             Select Case attr02.ToLower
@@ -485,6 +491,8 @@ Public Class Hbml
                                     hm.seizu.koudou.color = getColor(attr03)
                                 Case "style"
                                     hm.seizu.koudou.style = getStyle(attr03)
+                                Case "width"
+                                    hm.seizu.koudou.width = Val(attr03)
                             End Select
 
 

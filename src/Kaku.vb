@@ -82,7 +82,7 @@ Public Class Kaku
   ElseIf Len(DMS) = 7 Then
    strTemp = DMS
   ElseIf Len(DMS) = 5 Then
-   DMS = DMS & "00"
+   strTemp = DMS & "00"
   Else
    strTemp = "+000000"
   End If

@@ -521,9 +521,9 @@ Public Class Mado
 		disp = size
 		strBuff3 = ""
 		strBuff4 = ""
-		If strLen > 1 Then
+		If strLen > 0 Then
 			' An odd length puts the extra character in the second half. "ABCDE" splits into "AB"
-			' and "CDE".
+			' and "CDE", and "A" into "" and "A".
 			suu = Int(strLen / 2)
 			strBuff3 = text.Substring(0, suu)
 			strBuff4 = text.Substring(suu)

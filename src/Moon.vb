@@ -244,7 +244,7 @@ Public Class Moon
         Dim w As Single
         Dim getsurei As Integer
         Dim str As String
-        Dim sze As Integer
+        Dim sze As Single
         Dim fil As Boolean
         Dim filKage As Boolean
 
@@ -290,7 +290,7 @@ Public Class Moon
         w = width * zoom
         Me.drawMoon(g, x, y, w, getsurei, ptuki, fil, filKage)
         str = gdayJst.Day.ToString & "日"
-        ' Converted to Integer. The result must be at least 1, since Font rejects a size of 0.
+        ' Kept unrounded, so a small zoom still gives a size above 0.
         sze = intFontSize * zoom
         Me.drawText(zenOrNan, str, strAng, tx, ty, sze, clrFontColor, strFontName, g)
 
@@ -299,7 +299,7 @@ Public Class Moon
     ''' <summary>
     ''' The Single coordinates and angle passed from draw are rounded to Integer here.
     ''' </summary>
-    Private Sub drawText(ByVal zenOrNan As Boolean, ByVal text As String, ByVal ang As Integer, ByVal x As Integer, ByVal y As Integer, ByVal size As Integer, ByVal fontColor As Color, ByVal fontName As String, ByVal g As Graphics)
+    Private Sub drawText(ByVal zenOrNan As Boolean, ByVal text As String, ByVal ang As Integer, ByVal x As Integer, ByVal y As Integer, ByVal size As Single, ByVal fontColor As Color, ByVal fontName As String, ByVal g As Graphics)
 
         Dim my_Matrix As Drawing2D.Matrix = New Drawing2D.Matrix
         Dim my_Matrix_Def As Drawing2D.Matrix = New Drawing2D.Matrix
@@ -377,11 +377,11 @@ Public Class Moon
         For i = 0 To 179
             r1rad = i * Math.PI / 180
             ' r1 and r2 run from hy toward -hy as getsurei grows. Example: getsurei 0 gives r1 =
-            ' 8/7 hy, 11 gives r1 = -4/7 hy, 15 gives the full disc (r1 = -hy, r2 = hy), and 29
+            ' hy, 11 gives r1 = -4/7 hy, 15 gives the full disc (r1 = -hy, r2 = hy), and 29
             ' gives r2 = -hy.
             If getsurei < 7 Then
                 r2 = hy
-                r1 = hy * (8 - getsurei) / 7
+                r1 = hy * (7 - getsurei) / 7
             ElseIf 7 <= getsurei And getsurei < 15 Then
                 r2 = hy
                 r1 = hy * (7 - getsurei) / 7

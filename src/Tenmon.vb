@@ -296,7 +296,7 @@ Public Class Koudou
         Dim sekkeiJi, sekiiDo As Single
         Dim shazi As Single
         Dim sekkeisekii As stcSekkeiSekiiZahyo
-        Dim pen1 As New System.Drawing.Pen(clrColor)
+        Dim pen1 As New System.Drawing.Pen(clrColor, intWidth)
 
         If Not bolShow Then Exit Sub
 
@@ -407,8 +407,8 @@ Public Class Koses
                 Call Input(fn, strKeii)
                 Call Input(fn, tokyu)
                 Try
-                    ' The whole field is kept here, whereas the resource path keeps only its first
-                    ' letter. draw looks colours up by this exact string.
+                    ' Only the first letter is kept, as on the resource path: draw looks colours up
+                    ' by the class letter.
                     Call Input(fn, strSpectrum)
                 Catch ex As Exception
                     strSpectrum = "N"
@@ -420,12 +420,13 @@ Public Class Koses
                 clsKose(i).tokyu = tokyu
                 clsKose(i).sekkei.setHM(strBusin)
                 clsKose(i).sekii.setDMS(strKeii)
-                clsKose(i).spectrum = strSpectrum
+                clsKose(i).spectrum = Left(strSpectrum, 1)
+                If i > k Then k = i
 
             Loop
-            ' This is the record count, not the highest star number. Stars numbered above it are
-            ' skipped by draw and by the setters.
-            intKoseNum = j
+            ' The highest star number or the record count, whichever is larger, as on the
+            ' resource path, so every star is reached by the 1..koseN loops.
+            If k > j Then intKoseNum = k Else intKoseNum = j
             FileClose(fn)
 
         Catch ex As Exception
@@ -676,6 +677,8 @@ Public Class Koses
         Dim fnt1 As New System.Drawing.Font("ＭＳ　ゴシック", intFontSize * zoom)
 
         pen1.Width = intLineWidth
+        If intLineStyle = 1 Then pen1.DashStyle = Drawing2D.DashStyle.Dot
+        If intLineStyle = 2 Then pen1.DashStyle = Drawing2D.DashStyle.Dash
 
         For i = 1 To intKoseNum
             If clsKose(i) Is Nothing Then Continue For

@@ -49,10 +49,11 @@ Public Class UsrConColor
                     RadioButton3.Checked = True
                 Case clrColor4
                     RadioButton4.Checked = True
+                ' Slot 5 reacts only to Click, so checking it here raises no ColorSelected, and the
+                ' index is set by hand. An unmatched colour replaces the custom slot.
                 Case clrColor5
+                    intSelectedIndex = 5
                     RadioButton5.Checked = True
-                ' An unmatched colour replaces the custom slot. Slot 5 reacts only to Click, so
-                ' checking it here raises no ColorSelected, and the index is set by hand.
                 Case Else
                     intSelectedIndex = 5
                     RadioButton5.BackColor = clrColor

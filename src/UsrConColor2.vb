@@ -36,10 +36,11 @@ Public Class UsrConColor2
             Select Case clrSelectedColor
                 Case clrColor1
                     RadioButton1.Checked = True
+                ' Slot 2 reacts only to Click, so no ColorSelected is raised here, and the index is
+                ' set by hand. An unmatched colour replaces slot 2.
                 Case clrColor2
+                    intSelectedIndex = 2
                     RadioButton2.Checked = True
-                ' An unmatched colour replaces slot 2. Slot 2 reacts only to Click, so no
-                ' ColorSelected is raised here, and the index is set by hand.
                 Case Else
                     intSelectedIndex = 2
                     RadioButton2.BackColor = clrColor

@@ -379,17 +379,16 @@ Public Class Wakuse
                 g.FillEllipse(br, x - z / 2, y - z / 2, z, z)
         End Select
 
-        ' The label is the month and day only. One leading space is always added, and a second
-        ' when bolNameShow is True.
+        ' The label is the month and day, after the planet's name when bolNameShow is True, with
+        ' one leading space.
         str = stMonth & "月" & stDay & "日"
         If bolNameShow Then
-            str = " " & str
+            str = wakusei & " " & str
 
         End If
         str = " " & str
 
-        ' drawText takes Integer, so this is rounded; a size that rounds to 0 makes the Font
-        ' constructor throw, e.g. size 5 at zoom 0.1.
+        ' drawText takes the size unrounded, so a small zoom still gives a size above 0.
         sz = intNameFontSize * zoom
 
         drawText(zenOrNan, str, zn, tx, ty, sz, clrNameFontColor, strNameFontName, g)
@@ -401,7 +400,7 @@ Public Class Wakuse
     ''' Replaces the whole Graphics transform with a rotation of ang degrees about (x, y), so any
     ''' transform already on g is not applied to the text; the old one is put back afterwards.
     ''' </summary>
-    Private Sub drawText(ByVal zenOrNan As Boolean, ByVal text As String, ByVal ang As Integer, ByVal x As Integer, ByVal y As Integer, ByVal size As Integer, ByVal fontColor As Color, ByVal fontName As String, ByVal g As Graphics)
+    Private Sub drawText(ByVal zenOrNan As Boolean, ByVal text As String, ByVal ang As Integer, ByVal x As Integer, ByVal y As Integer, ByVal size As Single, ByVal fontColor As Color, ByVal fontName As String, ByVal g As Graphics)
 
 
         Dim matTemp As New System.Drawing.Drawing2D.Matrix

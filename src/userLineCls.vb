@@ -195,9 +195,10 @@ Public Class UserLines
     End Sub
     ''***************************************************************************************
     Public Function Clone() As UserLines
-        ' MemberwiseClone copies the array reference. The clone shares its UserLine slots with
-        ' this instance but keeps its own count.
+        ' The clone gets its own copy of the slot array and its own count; the UserLine items
+        ' themselves are shared.
         Dim u As UserLines = DirectCast(MemberwiseClone(), UserLines)
+        u.myUserLine = CType(myUserLine.Clone(), UserLine())
         Return u
     End Function
 End Class

@@ -158,8 +158,9 @@ Public Class UserTexts
     End Sub
     '***************************************************************************************
     Public Function Clone() As UserTexts
-        ' MemberwiseClone copies the array reference. The clone shares its UserText slots with
-        ' this instance but keeps its own count.
-        Return DirectCast(MemberwiseClone(), UserTexts)
+        ' The clone gets its own copy of the slot array and its own count; the UserText items
+        ' themselves are shared.
+        Clone = DirectCast(MemberwiseClone(), UserTexts)
+        Clone.myUserText = CType(myUserText.Clone(), UserText())
     End Function
 End Class
