@@ -177,6 +177,8 @@ Public Class Chihei
         ' Filled first so the outline drawn next stays on top of the white area.
         g.FillPolygon(nbrush, plot)
         g.DrawPolygon(pen, plot)
+        pen.Dispose()
+        nbrush.Dispose()
 
     End Sub
 
@@ -296,7 +298,8 @@ Public Class Chihei
 
         g.FillPolygon(nbrush, plot)
         g.DrawPolygon(pen, plot)
-
+        pen.Dispose()
+        nbrush.Dispose()
 
     End Sub
 
@@ -321,7 +324,8 @@ Public Class Chihei
         sf.LineAlignment = StringAlignment.Near
 
         '↓フォントのファミリ名とサイズを指定します
-        Dim fnt As New Font(New FontFamily(fontName), size, FontStyle.Regular)
+        Dim ff As New FontFamily(fontName)
+        Dim fnt As New Font(ff, size, FontStyle.Regular)
 
         '↓　文字列の中心座標
         cp = New PointF(x, y)
@@ -343,6 +347,9 @@ Public Class Chihei
         matrixRo.Dispose()
         matrixSV.Dispose()
         sf.Dispose()
+        fnt.Dispose()
+        ff.Dispose()
+        nbrush.Dispose()
 
     End Sub
 

@@ -131,6 +131,8 @@ Partial Public Class Form1
             e.Graphics.FillEllipse(pBrush, X1 - 4, Y1 - 4, 8, 8)
             e.Graphics.DrawLine(p, X1, Y1, X2, Y2)
         End If
+        p.Dispose()
+        pBrush.Dispose()
     End Sub
 
 
@@ -145,6 +147,8 @@ Partial Public Class Form1
             e.Graphics.FillEllipse(pBrush, X1 - 4, Y1 - 4, 8, 8)
             e.Graphics.DrawLine(p, X1, Y1, X2, Y2)
         End If
+        p.Dispose()
+        pBrush.Dispose()
 
     End Sub
 
@@ -159,6 +163,8 @@ Partial Public Class Form1
             e.Graphics.FillEllipse(pBrush, X1 - 4, Y1 - 4, 8, 8)
             e.Graphics.DrawLine(p, X1, Y1, X2, Y2)
         End If
+        p.Dispose()
+        pBrush.Dispose()
 
     End Sub
 
@@ -173,6 +179,8 @@ Partial Public Class Form1
             e.Graphics.FillEllipse(pBrush, X1 - 4, Y1 - 4, 8, 8)
             e.Graphics.DrawLine(p, X1, Y1, X2, Y2)
         End If
+        p.Dispose()
+        pBrush.Dispose()
 
     End Sub
 
@@ -189,6 +197,8 @@ Partial Public Class Form1
         brush = New System.Drawing.Drawing2D.LinearGradientBrush(srp, erp, Color.Black, Color.Silver)
         g.FillRectangle(brush, _
          0, 0, PanelZentenKage.Width, PanelZentenKage.Height)
+        brush.Dispose()
+        g.Dispose()
 
     End Sub
 
@@ -202,6 +212,8 @@ Partial Public Class Form1
         brush = New System.Drawing.Drawing2D.LinearGradientBrush(srp, erp, Color.Black, Color.Silver)
         g.FillRectangle(brush, _
          0, 0, PanelZentenMadoKage.Width, PanelZentenMadoKage.Height)
+        brush.Dispose()
+        g.Dispose()
 
     End Sub
 
@@ -215,6 +227,8 @@ Partial Public Class Form1
         brush = New System.Drawing.Drawing2D.LinearGradientBrush(srp, erp, Color.Black, Color.Silver)
         g.FillRectangle(brush, _
          0, 0, PanelNantenKage.Width, PanelNantenKage.Height)
+        brush.Dispose()
+        g.Dispose()
 
     End Sub
 
@@ -228,6 +242,8 @@ Partial Public Class Form1
         brush = New System.Drawing.Drawing2D.LinearGradientBrush(srp, erp, Color.Black, Color.Silver)
         g.FillRectangle(brush, _
          0, 0, PanelNantenMadoKage.Width, PanelNantenMadoKage.Height)
+        brush.Dispose()
+        g.Dispose()
 
     End Sub
 

@@ -199,6 +199,8 @@ Partial Public Class Form1
 					TextBox4.Width = CInt(TextBox4.Font.Size * (TextBox4.TextLength + 3) * 1.2) '20170417
 			End Select
 			F_MusDown = True
+		Else
+			ft.Dispose()
 		End If
 	End Sub
 	Private Sub mouseMoveUserText(ByVal page As Integer, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -267,6 +269,8 @@ Partial Public Class Form1
 					PictureBoxNantenMado.Invalidate()
 			End Select
 		End If
+		pn.Dispose()
+		w.Dispose()
 	End Sub
 	Private Sub mouseMoveUserLine(ByVal page As Integer, ByVal e As System.Windows.Forms.MouseEventArgs)
 		If F_MusDown = False Then Exit Sub

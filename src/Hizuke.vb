@@ -255,6 +255,8 @@ Public Class Hizuke
 
   Next
 
+  myPen.Dispose()
+  myBrush.Dispose()
  End Sub
 
  ''' <summary>
@@ -281,7 +283,8 @@ ByVal g As Drawing.Graphics)
   sf.Alignment = StringAlignment.Center
   ' Near line alignment hangs the text below the point in the rotated frame.
   sf.LineAlignment = StringAlignment.Near
-  myFont = New Font(New FontFamily(fontName), CType(size, Single), FontStyle.Regular)
+  Dim ff As New FontFamily(fontName)
+  myFont = New Font(ff, CType(size, Single), FontStyle.Regular)
 
   pointA = New PointF(x, y)
   myMatrix.Reset()
@@ -303,6 +306,9 @@ ByVal g As Drawing.Graphics)
   save_matrix.Dispose()
 
   sf.Dispose()
+  myBrush.Dispose()
+  myFont.Dispose()
+  ff.Dispose()
 
  End Sub
 

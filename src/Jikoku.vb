@@ -196,6 +196,7 @@ Public Class Jikoku
    Next
   Next
 
+  myPen.Dispose()
 
  End Sub  'method draw
 
@@ -221,7 +222,8 @@ ByVal g As Drawing.Graphics)
   ' Far line alignment puts the bottom of the text at the tick end in the rotated frame, unlike
   ' the date ring, which hangs text below the point.
   sf.LineAlignment = StringAlignment.Far
-  myFont = New Font(New FontFamily(fontName), CType(size, Single), FontStyle.Regular)
+  Dim ff As New FontFamily(fontName)
+  myFont = New Font(ff, CType(size, Single), FontStyle.Regular)
 
   pointA = New PointF(x, y)
   myMatrix.Reset()
@@ -238,6 +240,9 @@ ByVal g As Drawing.Graphics)
   save_matrix.Dispose()
 
   sf.Dispose()
+  myBrush.Dispose()
+  myFont.Dispose()
+  ff.Dispose()
 
  End Sub
 

@@ -251,6 +251,9 @@ Public Class Mado
 		End If
 		g.DrawEllipse(penOuter, w, h, 4 * zoom, 4 * zoom)
 		drawNorishiro(zenOrNan, g, zoom)
+		penBlack.Dispose()
+		penOuter.Dispose()
+		br.Dispose()
 	End Sub
 
 	''' <summary>
@@ -332,9 +335,12 @@ Public Class Mado
 
 		sf.Alignment = StringAlignment.Center		'文字列ののX方向位置
 		sf.LineAlignment = StringAlignment.Near
-		fontL = New Font(New FontFamily(strFontNameL), sizeL, FontStyle.Regular)
-		fontM = New Font(New FontFamily(strFontNameM), sizeM, FontStyle.Regular)
-		fontS = New Font(New FontFamily(strFontNameS), sizeS, FontStyle.Regular)
+		Dim ffL As New FontFamily(strFontNameL)
+		Dim ffM As New FontFamily(strFontNameM)
+		Dim ffS As New FontFamily(strFontNameS)
+		fontL = New Font(ffL, sizeL, FontStyle.Regular)
+		fontM = New Font(ffM, sizeM, FontStyle.Regular)
+		fontS = New Font(ffS, sizeS, FontStyle.Regular)
 
 		strBuff = intYear.ToString & "年"
 		If intMonth <> 0 Then
@@ -366,6 +372,16 @@ Public Class Mado
 			' Centred on hour 12, one medium-font row further from the rim than the title.
 			drawTextArc2(userText, 12, -90, intFontSizeL, strFontNameL, clrFontColorL, g, zoom)
 		End If
+		br.Dispose()
+		br2.Dispose()
+		br3.Dispose()
+		fontL.Dispose()
+		fontM.Dispose()
+		fontS.Dispose()
+		ffL.Dispose()
+		ffM.Dispose()
+		ffS.Dispose()
+		sf.Dispose()
 	End Sub
 
 	Private Sub drawTitleNan(ByVal g As Graphics, ByVal zoom As Double)
@@ -449,6 +465,13 @@ Public Class Mado
 		nanZahyoX = myZahyo.toMelleno(sekiiZahyo).x * zoom
 		nanZahyoY = myZahyo.toMelleno(sekiiZahyo).y * zoom
 		g.DrawString(strBuff, fontL, br, nanZahyoX, nanZahyoY, sf)
+		br.Dispose()
+		br2.Dispose()
+		br3.Dispose()
+		fontL.Dispose()
+		fontM.Dispose()
+		fontS.Dispose()
+		sf.Dispose()
 	End Sub
 
 	'  文字列の描画
@@ -768,6 +791,7 @@ Public Class Mado
 			pf = New PointF(zahyo_x, zahyo_y)
 			mat2.Reset()
 			mat2.RotateAt(degZenGen, pf, MatrixOrder.Append)
+			org.Dispose()
 			org = g.Transform
 			g.Transform = mat2
 			g.DrawString(strBuff2, font, fontColor2, zahyo_x, zahyo_y, sf)
@@ -779,6 +803,11 @@ Public Class Mado
 		mat2.Dispose()
 		org.Dispose()
 		sf.Dispose()
+		font.Dispose()
+		pen.Dispose()
+		fontColor2.Dispose()
+		br.Dispose()
+		fontColor4.Dispose()
 
 		' Hour after the last character and its trailing half step. A caller can pass it as ji to
 		' continue the text.

@@ -68,6 +68,7 @@ Public Class Moon
             FileClose(n)
 
         Catch ex As Exception
+            FileClose(n)
             'エラー時に埋込みデータから読替える:暫定処置
             '-ssi
             Dim stdA As String = My.Resources.MOONSSI
@@ -320,7 +321,8 @@ Public Class Moon
             my_StringFormat.Alignment = StringAlignment.Center
             my_StringFormat.LineAlignment = StringAlignment.Far
         End If
-        my_font = New Font(New FontFamily(fontName), size, FontStyle.Regular)
+        Dim ff As New FontFamily(fontName)
+        my_font = New Font(ff, size, FontStyle.Regular)
 
         cpoint = New System.Drawing.PointF(x, y)
 
@@ -335,6 +337,9 @@ Public Class Moon
         my_Matrix_Def.Dispose()
         my_Matrix.Dispose()
         my_StringFormat.Dispose()
+        my_font.Dispose()
+        ff.Dispose()
+        my_Pan.Dispose()
 
     End Sub
 
@@ -424,6 +429,9 @@ Public Class Moon
         Else
             g.DrawPolygon(pn, ps)
         End If
+        pn.Dispose()
+        brush.Dispose()
+        brushshadow.Dispose()
 
     End Sub
 

@@ -15,8 +15,8 @@ Public Class Names
         Erase clsName
         ReDim clsName(200)
         Dim cnt As Integer
+        Dim intHandle As Integer = FreeFile()
         Try
-            Dim intHandle As Integer = FreeFile()
             FileOpen(intHandle, "data\" & fileName, OpenMode.Input, OpenAccess.Default, OpenShare.Default)
             cnt = 0
             Dim strDirection As String = ""
@@ -55,6 +55,7 @@ Public Class Names
             intNameNum = cnt
             FileClose(intHandle)
         Catch ex As Exception
+            FileClose(intHandle)
             Dim tmp As String = My.Resources.NAMES
             ' Splitting on CR alone leaves a LF at the start of each piece. Val skips that LF, so
             ' the numeric first field still parses.
@@ -370,7 +371,8 @@ Public Class Names
         ' For example, size 4 at zoom 2.5 gives 10. The product must round to at least 1, because
         ' Font throws for a size of 0.
         Dim FontSize2 As Integer = CInt((fontSize * zoom))
-        Dim f As New Font(New FontFamily(fontName), FontSize2, FontStyle.Regular)
+        Dim ff As New FontFamily(fontName)
+        Dim f As New Font(ff, FontSize2, FontStyle.Regular)
 
 
         ' An unknown code keeps the StringFormat defaults (Near/Near) and no shift. Alignment puts
@@ -444,6 +446,7 @@ Public Class Names
         matRotate.Reset()
         matRotate.RotateAt(rtotate, ctrlPoint, Drawing2D.MatrixOrder.Append)
 
+        matSave.Dispose()
         ' g.Transform returns a copy, so disposing matSave after restoring it does not affect g.
         matSave = g.Transform
 
@@ -456,6 +459,9 @@ Public Class Names
         matSave.Dispose()
 
         strFrm.Dispose()
+        f.Dispose()
+        ff.Dispose()
+        brush.Dispose()
     End Sub
 
     ''' <summary>

@@ -33,6 +33,7 @@ Public Class Seiza
             intSeizaNum = intRow
             FileClose(cnt)
         Catch ex As Exception
+            FileClose(cnt)
             ' As in Names, elements 0 and UBound of the split resource are never drawn.
             Me.strSeiza = My.Resources.CONS_YALE.Split(Chr(13))
             intSeizaNum = strSeiza.GetUpperBound(0) - 1
@@ -259,6 +260,8 @@ Public Class Seiza
                 Next
             End If
         Next
+        penKisetsu.Dispose()
+        pen.Dispose()
     End Sub
 
     ''' <summary>

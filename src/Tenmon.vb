@@ -29,8 +29,8 @@ Public Class Locations
 
         ' Any exception while reading the file, not only a missing file, switches to the embedded
         ' resource.
+        Dim fn As Integer = FreeFile()
         Try
-            Dim fn As Integer = FreeFile()
             FileOpen(fn, "data\IDOKEIDO.DAT", OpenMode.Input)
 
             Input(fn, ch)
@@ -84,7 +84,7 @@ Public Class Locations
             FileClose(fn)
 
         Catch ex As Exception
-
+            FileClose(fn)
 
             Dim locationList() As String
             Dim stmp() As String
@@ -198,14 +198,15 @@ Public Class Locations
     End Function
 
     ''' <summary>
-    ''' Returns the last match among 1..48, or 0 when none matches. Only the argument is trimmed,
-    ''' not the stored names.
+    ''' Returns the last match among 1..48, or 0 when none matches, also for Nothing, the name of the
+    ''' empty location that an unknown prefecture gives (String.Equals, unlike =, does not take an
+    ''' empty slot's Nothing for ""). Only the argument is trimmed, not the stored names.
     ''' </summary>
     Public Function getKenNum(ByVal ken As String) As Integer
         Dim match As Integer
-        Dim ken1 As String = ken.Trim
+        Dim ken1 As String = Trim(ken)
         For i As Integer = 1 To 48
-            If d(i, 0).ken = ken1 Then
+            If String.Equals(d(i, 0).ken, ken1) Then
                 match = i
             End If
         Next
@@ -218,7 +219,7 @@ Public Class Locations
     ''' </summary>
     Public Function getShiNum(ByVal ken As String, ByVal shi As String) As Integer
         Dim match, i, k As Integer
-        Dim shi1 As String = shi.Trim
+        Dim shi1 As String = Trim(shi)
 
         k = getKenNum(ken)
         For i = 1 To Val(Me.Location(k, 0).shi)
@@ -298,7 +299,7 @@ Public Class Koudou
         Dim sekkeisekii As stcSekkeiSekiiZahyo
         Dim pen1 As New System.Drawing.Pen(clrColor, intWidth)
 
-        If Not bolShow Then Exit Sub
+        If Not bolShow Then pen1.Dispose() : Exit Sub
 
         ' Other values keep the pen's default solid style. The constructor starts at 1, dotted.
         Select Case intStyle
@@ -352,6 +353,7 @@ Public Class Koudou
             lastY2 = y2
 
         Next Di
+        pen1.Dispose()
     End Sub
 
 End Class
@@ -394,8 +396,8 @@ Public Class Koses
 
         myZahyo = zahyo
 
+        Dim fn As Integer = FreeFile()
         Try
-            Dim fn As Integer = FreeFile()
             FileOpen(fn, "data\" + fileName, OpenMode.Input)
 
             j = 0
@@ -430,6 +432,7 @@ Public Class Koses
             FileClose(fn)
 
         Catch ex As Exception
+            FileClose(fn)
             Dim ekiN As Integer
             ' MILKYWAY is only a starting value. A name not listed below keeps ekiN at 0, so no
             ' stars load.
@@ -735,6 +738,9 @@ Public Class Koses
                 If bolShowNum Then drawText(zenOrNan, i.ToString(), fnt1, br1, "R", 5, clsKose(i).sekkeiSekii, g, zoom)
             End If
         Next
+        pen1.Dispose()
+        br1.Dispose()
+        fnt1.Dispose()
     End Sub
 
 

@@ -119,6 +119,7 @@ Public Class UsrOdCombo
         e.Graphics.DrawLine(Pens.Aqua, stXbg + 50, stYbg + 6, stXbg + 100, stYbg + 6)
 
         e.DrawFocusRectangle()
+        fBrush.Dispose()
 
     End Sub
 

@@ -93,6 +93,7 @@ Public Class Wakuse
             FileClose(flnum)
 
         Catch ex As Exception
+            FileClose(flnum)
 
             ' Any failure in any of the three files reloads all three tables from the built-in
             ' resources, so a table already read from disk is replaced. Only the four planet file
@@ -392,7 +393,8 @@ Public Class Wakuse
         sz = intNameFontSize * zoom
 
         drawText(zenOrNan, str, zn, tx, ty, sz, clrNameFontColor, strNameFontName, g)
-
+        kpn.Dispose()
+        br.Dispose()
 
     End Sub
 
@@ -421,7 +423,8 @@ Public Class Wakuse
         End If
 
 
-        fntTemp = New System.Drawing.Font(New FontFamily(fontName), size, System.Drawing.FontStyle.Regular)
+        Dim ff As New FontFamily(fontName)
+        fntTemp = New System.Drawing.Font(ff, size, System.Drawing.FontStyle.Regular)
 
 
         ptHelmCenter = New PointF(x, y)
@@ -440,6 +443,9 @@ Public Class Wakuse
         mHelmMatrix.Dispose()
         matTemp.Dispose()
         sdrFormat.Dispose()
+        fntTemp.Dispose()
+        ff.Dispose()
+        brsTemp.Dispose()
 
     End Sub
 
@@ -464,6 +470,7 @@ Public Class Wakuse
         xyp = New PointF(x, y)
         matt.Reset()
         matt.RotateAt(ang, xyp, Drawing2D.MatrixOrder.Append)
+        mat.Dispose()
         mat = g.Transform
         g.Transform = matt
 
@@ -483,6 +490,8 @@ Public Class Wakuse
 
         matt.Dispose()
         mat.Dispose()
+        kpn.Dispose()
+        br.Dispose()
 
     End Sub
 
@@ -499,6 +508,7 @@ Public Class Wakuse
         xyp = New PointF(x, y)
         matt.Reset()
         matt.RotateAt(ang, xyp, Drawing2D.MatrixOrder.Append)
+        mat.Dispose()
         mat = g.Transform
         g.Transform = matt
 
@@ -512,6 +522,7 @@ Public Class Wakuse
 
         matt.Dispose()
         mat.Dispose()
+        kpn.Dispose()
 
     End Sub
 
@@ -530,6 +541,7 @@ Public Class Wakuse
         xyp = New PointF(x, y)
         mate.Reset()
         mate.RotateAt(ang, xyp, Drawing2D.MatrixOrder.Append)
+        mat.Dispose()
         mat = g.Transform
         g.Transform = mate
 
@@ -547,6 +559,7 @@ Public Class Wakuse
 
         mate.Dispose()
         mat.Dispose()
+        kpn.Dispose()
 
     End Sub
     Public Sub drawSaturn(ByVal ang As Integer, ByVal x As Single, ByVal y As Single, ByVal w As Single, ByVal cl As Color, ByVal g As Graphics)
@@ -569,6 +582,7 @@ Public Class Wakuse
         xyp = New PointF(x, y)
         matt.Reset()
         matt.RotateAt(ang, xyp, Drawing2D.MatrixOrder.Append)
+        mat.Dispose()
         mat = g.Transform
         g.Transform = matt
 
@@ -588,6 +602,8 @@ Public Class Wakuse
         g.Transform = mat
         matt.Dispose()
         mat.Dispose()
+        kpn.Dispose()
+        br.Dispose()
 
     End Sub
 

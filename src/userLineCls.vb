@@ -188,8 +188,11 @@ Public Class UserLines
                 If myUserLine(n).style >= 3 And myUserLine(n).style <= 5 Then
                     Dim a As Double = Math.Atan2(intY2 - intY1, intX2 - intX1)
                     Dim s As Double = 4 * myPen.Width
-                    g.FillPolygon(New SolidBrush(myPen.Color), New PointF() {New PointF(intX2, intY2), New PointF(intX2 - s * Math.Cos(a - 0.5), intY2 - s * Math.Sin(a - 0.5)), New PointF(intX2 - s * Math.Cos(a + 0.5), intY2 - s * Math.Sin(a + 0.5))})
+                    Dim br As New SolidBrush(myPen.Color)
+                    g.FillPolygon(br, New PointF() {New PointF(intX2, intY2), New PointF(intX2 - s * Math.Cos(a - 0.5), intY2 - s * Math.Sin(a - 0.5)), New PointF(intX2 - s * Math.Cos(a + 0.5), intY2 - s * Math.Sin(a + 0.5))})
+                    br.Dispose()
                 End If
+                myPen.Dispose()
             End If
         Next
     End Sub

@@ -128,6 +128,7 @@ Public Class UserTexts
     Public Sub draw(ByVal page As Integer, ByVal g As Graphics, ByVal zoom As Double)
         Dim myBrush As System.Drawing.Brush
         Dim myFont As Font
+        Dim ff As System.Drawing.FontFamily
         Dim strText As String
         Dim intX As Integer
         Dim intY As Integer
@@ -138,13 +139,15 @@ Public Class UserTexts
                 '////フォントの取得をここで行ない、互換性検証する
                 Try
                     ' The size is in points, the Font default unit, multiplied by zoom.
-                    myFont = New System.Drawing.Font(New System.Drawing.FontFamily(myUserText(n).fontName), myUserText(n).fontSize * zoom)
+                    ff = New System.Drawing.FontFamily(myUserText(n).fontName)
+                    myFont = New System.Drawing.Font(ff, myUserText(n).fontSize * zoom)
                 Catch ex As Exception
                     ' Any failure above lands here and the stored fontName is rewritten, so later
                     ' draws use the fallback too. The retry is not caught, so a failure unrelated
                     ' to the name is raised from draw.
                     myUserText(n).fontName = "ＭＳ ゴシック"
-                    myFont = New System.Drawing.Font(New System.Drawing.FontFamily(myUserText(n).fontName), myUserText(n).fontSize * zoom)
+                    ff = New System.Drawing.FontFamily(myUserText(n).fontName)
+                    myFont = New System.Drawing.Font(ff, myUserText(n).fontSize * zoom)
                 End Try
                 ''データを文字列変数へ取得
                 strText = myUserText(n).text
@@ -153,6 +156,9 @@ Public Class UserTexts
                 intX = myUserText(n).p1.X * zoom
                 intY = myUserText(n).p1.Y * zoom
                 g.DrawString(strText, myFont, myBrush, intX, intY)
+                myFont.Dispose()
+                ff.Dispose()
+                myBrush.Dispose()
             End If
         Next
     End Sub

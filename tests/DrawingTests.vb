@@ -23,6 +23,7 @@ Public Class DrawingTests
 
         f.ComboBoxSeiya.SelectedItem = "cmで指定"
         f.NumericUpDownSeiyaR.Value = 60
+        m.seizu.koudou.width = 3 : m.seizu.sekidou.width = 2 : m.seizu.sekkei.width = 4 : m.seizu.sekii.width = 4
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "alratra-test.hbml")
         Dim hb As Hbml = CType(Field(f, "myHbml"), Hbml)
         hb.getParam(m)
@@ -45,6 +46,32 @@ Public Class DrawingTests
         Assert.Equal("夏の夜", m2.userTexts.userText(1).text.Trim())
         Assert.Equal(3, m2.userTexts.userText(1).page)
         Assert.Equal(m.zahyo.seiyaR, m2.zahyo.seiyaR)
+        Assert.Equal({3, 2, 4, 4}, {m2.seizu.koudou.width, m2.seizu.sekidou.width, m2.seizu.sekkei.width, m2.seizu.sekii.width})
+        Run(g, "setCntrl")
+        Assert.Equal(3D, g.NumericUpDownWidthKodo.Value)
+        Assert.Equal(2D, g.NumericUpDownWidthSekido.Value)
+    End Sub
+
+    <Fact>
+    Public Sub AClonedListKeepsItsItemsAndAFullListItsCount()
+        Dim m As Melleno = Chart()
+        m.userLines.addLine(New UserLine()) : m.userLines.addLine(New UserLine())
+        Dim lines As UserLines = m.userLines.Clone()
+        m.userLines.undo()
+        Assert.NotNull(lines.userLine(2))
+        m.userTexts.addText(New UserText()) : m.userTexts.addText(New UserText())
+        Dim texts As UserTexts = m.userTexts.Clone()
+        texts.undo()
+        Assert.NotNull(m.userTexts.userText(2))
+        Dim c As New Chujis("chuji.gif")
+        For i As Integer = 1 To 100
+            c.addChuji(New Chuji())
+        Next
+        Assert.Throws(Of IndexOutOfRangeException)(Sub() c.addChuji(New Chuji()))
+        Assert.Equal(100, c.chujiNum)
+        Dim copy As Chujis = c.Clone()
+        c.clearAll()
+        Assert.NotNull(copy(100))
     End Sub
 
     <Fact>

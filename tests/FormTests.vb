@@ -29,11 +29,22 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Public Sub AColourHeldInTheCustomSlotSelectsThatSlot()
+        Dim f As Form1 = Start()
+        Dim c As UsrConColor = f.UsrConColorSeizu
+        c.color5 = Color.Teal : c.selectedIndex = 2 : c.selectedColor = Color.Teal
+        Assert.Equal(5, c.selectedIndex)
+        Dim c2 As UsrConColor2 = f.UserConColor2SpectrumM
+        c2.color2 = Color.Teal : c2.selectedIndex = 1 : c2.selectedColor = Color.Teal
+        Assert.Equal(2, c2.selectedIndex)
+    End Sub
+
+    <Fact>
     Public Sub OpenGivesTheWindowOfThePlaceInTheFile()
         Dim f As Form1 = Start()
         Dim m As Melleno = CType(Field(f, "myMelleno"), Melleno)
         Dim hb As Hbml = CType(Field(f, "myHbml"), Hbml)
-        IO.File.WriteAllText(IO.Path.Combine(IO.Path.GetTempPath(), "alratra-place.hbml"), Global.alratra.My.Resources.melleno_ini.Replace("pref=滋賀県 city=大津市", "pref=北海道 city=札幌市").Replace("paper=A4 width=90", "paper="""" width=60").Replace("scale width=10", "scale width=20"))
+        IO.File.WriteAllText(IO.Path.Combine(IO.Path.GetTempPath(), "alratra-place.hbml"), Global.alratra.My.Resources.melleno_ini.Replace("pref=滋賀県 city=大津市", "pref=北海道 city=札幌市").Replace("paper=A4 width=90", "paper="""" width=60").Replace("scale width=10", "scale width=20").Replace("<stars show=True color=Cyan", "<stars show=False color=Cyan"))
         hb.openHbml(IO.Path.GetTempPath(), "alratra-place.hbml")
         hb.setParam(CType(Field(f, "myOp"), Options), m, CType(Field(f, "myLocations"), Locations))
         Run(f, "setCntrl")
@@ -43,6 +54,14 @@ Public Class FormTests
         Assert.Equal(141.35, m.mado.memori.tokeiDo, 1)
         Assert.Equal(CInt(60 * New Tani().mmToPx), m.zahyo.seiyaR)
         Assert.Equal(CInt(20 * New Tani().mmToPx), m.zahyo.wakuWidth)
+        Assert.False(f.CheckBoxKosemei.Checked)
+        ' a prefecture that the list does not hold leaves both combos without a choice
+        IO.File.WriteAllText(IO.Path.Combine(IO.Path.GetTempPath(), "alratra-place.hbml"), Global.alratra.My.Resources.melleno_ini.Replace("pref=滋賀県", "pref=東京"))
+        hb.openHbml(IO.Path.GetTempPath(), "alratra-place.hbml")
+        hb.setParam(CType(Field(f, "myOp"), Options), m, CType(Field(f, "myLocations"), Locations))
+        Run(f, "setCntrl")
+        Assert.Equal(-1, f.ComboBoxKen.SelectedIndex)
+        Assert.Empty(f.ComboBoxShi.Items)
     End Sub
 
     <Fact>
@@ -52,7 +71,9 @@ Public Class FormTests
         f.ComboBoxKen.SelectedItem = "北海道"
         Assert.Equal("札幌市", f.ComboBoxShi.SelectedItem)
         f.ComboBoxSeiya.SelectedItem = "A3の最大"
+        m.mado.memori.fontName = "Sans"
         Run(f, "MenuButtonDraw")
+        Assert.Equal(f.ComboBoxFontJi.SelectedItem, m.mado.memori.fontName)
         Plate(m, 2)
         Assert.Equal(43.06, m.mado.chihei.hokuiDo, 1)
         Assert.Equal(141.35, m.mado.memori.tokeiDo, 1)
@@ -92,6 +113,8 @@ Public Class FormTests
         Assert.Contains("星座早見盤", f.TextBoxDoc.Text)
         Run(f, "HelpToolStripButton_Click", f, EventArgs.Empty)
         Assert.Equal(CType(Field(f, "myOp"), Options).urlHome, f.ToolStripTextBoxAd.Text)
+        f.ToolStripTextBoxAd.Text = "www.example.com"
+        Run(f, "ToolStripButtonGo_Click", f, EventArgs.Empty)
         Dim about As New AboutBox1()
         about.Show()
         Assert.True(about.Visible)

@@ -65,5 +65,8 @@ Public Class MoonPlanetTests
         Assert.Equal(0, Painted(m, Color.Lime, mar15))
         m.month = 3
         Assert.True(Painted(m, Color.Lime, mar15) > 0)
+        ' labels of the smallest size at the smallest zoom
+        moon.fontSize = 1 : v.nameFontSize = 1 : m.zoom = 0.4
+        Plate(m, 1)
     End Sub
 End Class

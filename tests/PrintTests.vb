@@ -2,12 +2,12 @@ Imports System.Drawing.Printing
 
 Public Class PrintTests
     ''' <summary>
-    ''' One run of PrintDocument1 as MenuButtonView starts it, on a preview controller: for each
-    ''' page, 1 for a window plate (more Cyan than Navy), -1 for a chart (the Navy disc), 0 if blank.
+    ''' One run of PrintDocument1, on a preview controller, started again after the run before as the
+    ''' print button of the preview window does: for each page, 1 for a window plate (more Cyan than
+    ''' Navy), -1 for a chart (the Navy disc), 0 if blank.
     ''' </summary>
     Private Function PageKinds(ByVal f As Form1, ByVal m As Melleno) As Integer()
         Dim c As New PreviewPrintController()
-        GetType(Form1).GetField("Next_Page", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, 1)
         f.PrintDocument1.PrintController = c
         f.PrintDocument1.Print()
         Dim pages = c.GetPreviewPageInfo().Select(Function(p) New Bitmap(p.Image))
@@ -19,6 +19,7 @@ Public Class PrintTests
         Dim f As Form1 = Start()
         Dim m As Melleno = CType(Field(f, "myMelleno"), Melleno)
         Dim zoom As Single = m.zoom
+        Assert.Equal({-1, 1, -1, 1}, PageKinds(f, m))
         Assert.Equal({-1, 1, -1, 1}, PageKinds(f, m))
         f.PrintDocument1.PrinterSettings.PrintRange = PrintRange.SomePages
         f.PrintDocument1.PrinterSettings.FromPage = 2

@@ -31,6 +31,27 @@ Public Class SkyTests
     End Sub
 
     <Fact>
+    Public Sub ACatalogueFileGivesEachStarItsNumberPlaceAndSpectralColour()
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "alratra-yale")
+        IO.Directory.CreateDirectory(IO.Path.Combine(dir, "data"))
+        IO.File.WriteAllText(IO.Path.Combine(dir, "data", "YALE"), "HR" & vbCrLf & "1,063000,+123000,1,A0V" & vbCrLf & "5,120000,+4530,1,K5III" & vbCrLf)
+        Dim m As Melleno = Chart()
+        Dim k As Koses
+        Dim cwd As String = Environment.CurrentDirectory
+        Try
+            Environment.CurrentDirectory = dir
+            k = New Koses(m.zahyo, "YALE")
+        Finally
+            Environment.CurrentDirectory = cwd
+        End Try
+        Assert.Equal(5, k.koseN)
+        Assert.Equal(45.5, k(5).sekkeiSekii.sekiiDo, 3)
+        k.width = 10 : k.showSpectrum = True
+        Dim p As PointF = m.zahyo.toMelleno(k(5).sekkeiSekii)
+        Assert.Equal(Color.Orange.ToArgb(), Paint(Sub(g) k.draw(True, g, 1)).GetPixel(CInt(p.X), CInt(p.Y)).ToArgb())
+    End Sub
+
+    <Fact>
     Public Sub TheSummerTriangleJoinsVegaAndAltair()
         Dim m As Melleno = Chart()
         Dim s As Seiza = m.seizu.seiza
