@@ -241,7 +241,7 @@ Partial Class Form1
         Me.UsrConColorSaturn.Name = "UsrConColorSaturn"
         Me.UsrConColorSaturn.selectedColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.UsrConColorSaturn.selectedIndex = 1
-        Me.UsrConColorSaturn.Size = New System.Drawing.Size(A4Width, 18)
+        Me.UsrConColorSaturn.Size = New System.Drawing.Size(209, 18)
         Me.UsrConColorSaturn.TabIndex = 5
         Me.UsrConColorSaturn.titleText = "・土星"
         '
@@ -256,7 +256,7 @@ Partial Class Form1
         Me.UsrConColorVenus.Name = "UsrConColorVenus"
         Me.UsrConColorVenus.selectedColor = System.Drawing.Color.Fuchsia
         Me.UsrConColorVenus.selectedIndex = 1
-        Me.UsrConColorVenus.Size = New System.Drawing.Size(A4Width, 20)
+        Me.UsrConColorVenus.Size = New System.Drawing.Size(209, 20)
         Me.UsrConColorVenus.TabIndex = 2
         Me.UsrConColorVenus.titleText = "・金星"
         '
@@ -271,7 +271,7 @@ Partial Class Form1
         Me.UsrConColorMars.Name = "UsrConColorMars"
         Me.UsrConColorMars.selectedColor = System.Drawing.Color.Red
         Me.UsrConColorMars.selectedIndex = 1
-        Me.UsrConColorMars.Size = New System.Drawing.Size(A4Width, 18)
+        Me.UsrConColorMars.Size = New System.Drawing.Size(209, 18)
         Me.UsrConColorMars.TabIndex = 3
         Me.UsrConColorMars.titleText = "・火星"
         '
@@ -286,7 +286,7 @@ Partial Class Form1
         Me.UsrConColorMoon.Name = "UsrConColorMoon"
         Me.UsrConColorMoon.selectedColor = System.Drawing.Color.Yellow
         Me.UsrConColorMoon.selectedIndex = 1
-        Me.UsrConColorMoon.Size = New System.Drawing.Size(A4Width, 20)
+        Me.UsrConColorMoon.Size = New System.Drawing.Size(209, 20)
         Me.UsrConColorMoon.TabIndex = 1
         Me.UsrConColorMoon.titleText = "・月"
         '
@@ -301,7 +301,7 @@ Partial Class Form1
         Me.UsrConColorJupiter.Name = "UsrConColorJupiter"
         Me.UsrConColorJupiter.selectedColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.UsrConColorJupiter.selectedIndex = 1
-        Me.UsrConColorJupiter.Size = New System.Drawing.Size(A4Width, 18)
+        Me.UsrConColorJupiter.Size = New System.Drawing.Size(209, 18)
         Me.UsrConColorJupiter.TabIndex = 4
         Me.UsrConColorJupiter.titleText = "・木星"
         '
@@ -316,7 +316,7 @@ Partial Class Form1
         Me.UsrConColorAmanogawa.Name = "UsrConColorAmanogawa"
         Me.UsrConColorAmanogawa.selectedColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.UsrConColorAmanogawa.selectedIndex = 1
-        Me.UsrConColorAmanogawa.Size = New System.Drawing.Size(A4Width, 18)
+        Me.UsrConColorAmanogawa.Size = New System.Drawing.Size(209, 18)
         Me.UsrConColorAmanogawa.TabIndex = 2
         Me.UsrConColorAmanogawa.titleText = "・天の川"
         '
@@ -331,7 +331,7 @@ Partial Class Form1
         Me.UsrConColorKose.Name = "UsrConColorKose"
         Me.UsrConColorKose.selectedColor = System.Drawing.Color.Yellow
         Me.UsrConColorKose.selectedIndex = 1
-        Me.UsrConColorKose.Size = New System.Drawing.Size(A4Width, 18)
+        Me.UsrConColorKose.Size = New System.Drawing.Size(209, 18)
         Me.UsrConColorKose.TabIndex = 1
         Me.UsrConColorKose.titleText = "・恒星"
         '
@@ -346,7 +346,7 @@ Partial Class Form1
         Me.UsrConColorWaku.Name = "UsrConColorWaku"
         Me.UsrConColorWaku.selectedColor = System.Drawing.Color.Navy
         Me.UsrConColorWaku.selectedIndex = 1
-        Me.UsrConColorWaku.Size = New System.Drawing.Size(A4Width, 18)
+        Me.UsrConColorWaku.Size = New System.Drawing.Size(209, 18)
         Me.UsrConColorWaku.TabIndex = 3
         Me.UsrConColorWaku.titleText = "・目盛り枠"
         '
@@ -361,7 +361,7 @@ Partial Class Form1
         Me.UsrConColorSeizu.Name = "UsrConColorSeizu"
         Me.UsrConColorSeizu.selectedColor = System.Drawing.Color.Navy
         Me.UsrConColorSeizu.selectedIndex = 1
-        Me.UsrConColorSeizu.Size = New System.Drawing.Size(A4Width, 20)
+        Me.UsrConColorSeizu.Size = New System.Drawing.Size(209, 20)
         Me.UsrConColorSeizu.TabIndex = 1
         Me.UsrConColorSeizu.titleText = "・星図背景"
         '
@@ -376,7 +376,7 @@ Partial Class Form1
         Me.UsrConColorMado.Name = "UsrConColorMado"
         Me.UsrConColorMado.selectedColor = System.Drawing.Color.Cyan
         Me.UsrConColorMado.selectedIndex = 1
-        Me.UsrConColorMado.Size = New System.Drawing.Size(A4Width, 18)
+        Me.UsrConColorMado.Size = New System.Drawing.Size(209, 18)
         Me.UsrConColorMado.TabIndex = 2
         Me.UsrConColorMado.titleText = "・表紙窓"
         '

@@ -136,7 +136,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub PictureBoxZenMado_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBoxZentenMado.Paint
+    Private Sub PictureBoxZentenMado_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBoxZentenMado.Paint
 
         Dim p As New System.Drawing.Pen(UsrOdCombo1.selectedColor)
         Dim pBrush As New System.Drawing.SolidBrush(UsrOdCombo1.selectedColor)
@@ -168,7 +168,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBoxNanMado_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBoxNantenMado.Paint
+    Private Sub PictureBoxNantenMado_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBoxNantenMado.Paint
 
         Dim p As New System.Drawing.Pen(UsrOdCombo1.selectedColor)
         Dim pBrush As New System.Drawing.SolidBrush(UsrOdCombo1.selectedColor)
@@ -185,11 +185,10 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Panel2_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelZentenKage.Paint
+    Private Sub PanelZentenKage_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelZentenKage.Paint
         Dim brush As Brush
         Dim g As Graphics = PanelZentenKage.CreateGraphics
-        Dim p As New Point(PanelZentenKage.Width, 0)
-        Dim srp As New Point(p.X, p.Y)
+        Dim srp As New Point(PanelZentenKage.Width, 0)
         Dim erp As New Point(PanelZentenKage.Width, PanelZentenKage.Height + 30)
 
         ' The gradient runs straight down from black at the top edge to silver 30 pixels below the
@@ -202,11 +201,10 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Panel4_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelZentenMadoKage.Paint
+    Private Sub PanelZentenMadoKage_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelZentenMadoKage.Paint
         Dim brush As Brush
         Dim g As Graphics = PanelZentenMadoKage.CreateGraphics
-        Dim p As New Point(PanelZentenMadoKage.Width, 0)
-        Dim srp As New Point(p.X, p.Y)
+        Dim srp As New Point(PanelZentenMadoKage.Width, 0)
         Dim erp As New Point(PanelZentenMadoKage.Width, PanelZentenMadoKage.Height + 30)
 
         brush = New System.Drawing.Drawing2D.LinearGradientBrush(srp, erp, Color.Black, Color.Silver)
@@ -217,11 +215,10 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Panel6_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelNantenKage.Paint
+    Private Sub PanelNantenKage_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelNantenKage.Paint
         Dim brush As Brush
         Dim g As Graphics = PanelNantenKage.CreateGraphics
-        Dim p As New Point(PanelNantenKage.Width, 0)
-        Dim srp As New Point(p.X, p.Y)
+        Dim srp As New Point(PanelNantenKage.Width, 0)
         Dim erp As New Point(PanelNantenKage.Width, PanelNantenKage.Height + 30)
 
         brush = New System.Drawing.Drawing2D.LinearGradientBrush(srp, erp, Color.Black, Color.Silver)
@@ -232,11 +229,10 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Panel8_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelNantenMadoKage.Paint
+    Private Sub PanelNantenMadoKage_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelNantenMadoKage.Paint
         Dim brush As Brush
         Dim g As Graphics = PanelNantenMadoKage.CreateGraphics
-        Dim p As New Point(PanelNantenMadoKage.Width, 0)
-        Dim srp As New Point(p.X, p.Y)
+        Dim srp As New Point(PanelNantenMadoKage.Width, 0)
         Dim erp As New Point(PanelNantenMadoKage.Width, PanelNantenMadoKage.Height + 30)
 
         brush = New System.Drawing.Drawing2D.LinearGradientBrush(srp, erp, Color.Black, Color.Silver)
@@ -933,7 +929,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxZenten.Click
+    Private Sub PictureBoxZenten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxZenten.Click
         If Not F_BtnDrawText Then PictureBoxZenten.Select()
 
     End Sub

@@ -24,7 +24,7 @@ Partial Public Class Form1
 		F_MusDrag = False
 		If F_BtnDrawLine = True Then mouseUpUserLine(1, e)
 	End Sub
-	Private Sub PictureBoxEntenMado_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxZentenMado.MouseUp
+	Private Sub PictureBoxZentenMado_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxZentenMado.MouseUp
 		F_MusDrag = False
 		If F_BtnDrawLine = True Then mouseUpUserLine(2, e)
 	End Sub
@@ -162,7 +162,6 @@ Partial Public Class Form1
 		aPanel.AutoScrollPosition = New Point(pntDrag.X - p.X - pntScrollPosition.X, pntDrag.Y - p.Y - pntScrollPosition.Y)
 	End Sub
 	Private Sub mouseDownChuji(ByVal e As System.Windows.Forms.MouseEventArgs)
-		Dim ch As Chuji = New Chuji()
 		X1 = e.X : Y1 = e.Y
 	End Sub
 	Private Sub mouseMoveChuji(ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -236,8 +235,6 @@ Partial Public Class Form1
 		End If
 	End Sub
 	Private Sub mouseUpUserLine(ByVal page As Integer, ByVal e As System.Windows.Forms.MouseEventArgs)
-		Dim w As Graphics = PictureBoxZenten.CreateGraphics()
-		Dim pn As Pen = New Pen(UsrOdCombo1.selectedColor())
 		Dim cl As UserLine = New UserLine()	'ユーザー線
 		Dim ratio As Double = myMelleno.zoom
 		If F_MusDown = True Then
@@ -269,8 +266,6 @@ Partial Public Class Form1
 					PictureBoxNantenMado.Invalidate()
 			End Select
 		End If
-		pn.Dispose()
-		w.Dispose()
 	End Sub
 	Private Sub mouseMoveUserLine(ByVal page As Integer, ByVal e As System.Windows.Forms.MouseEventArgs)
 		If F_MusDown = False Then Exit Sub
@@ -372,19 +367,17 @@ Partial Public Class Form1
 		' month chosen.
 		ComboBoxMonth.Items.Add("--")
 		For mn = 1 To 12
-			Dim s As String
-			s = mn.ToString()
-			ComboBoxMonth.Items.Add(s)
+			ComboBoxMonth.Items.Add(mn.ToString())
 		Next
 		ComboBoxMonth.SelectedIndex = 0
 	End Sub
 	Private Sub setComboBoxLocation()
 		Dim i As Integer, maxShi As Integer
 		For i = 1 To 47
-			ComboBoxKen.Items.Add((myLocations.ken(i, 1)))	'都道府県
+			ComboBoxKen.Items.Add(myLocations.ken(i, 1))	'都道府県
 		Next
-		' Index 24 is the 25th prefecture, matching the 25 passed to get_shi; entry 0 of get_shi
-		' holds the city count as text.
+		' Index 24 is the 25th prefecture, matching the 25 passed to shi; entry 0 of shi holds the
+		' city count as text.
 		ComboBoxKen.SelectedIndex = 25 - 1					'岩手に設定
 		maxShi = CInt(Val(myLocations.shi(25, 0)))	'岩手県に含まれる市の数
 		ComboBoxShi.Items.Clear()							'全部クリアしてから
@@ -405,9 +398,7 @@ Partial Public Class Form1
 	Private Sub setComboBoxFont(ByVal combo As Windows.Forms.ComboBox)
 		Dim isml As New System.Drawing.Text.InstalledFontCollection '現在のセッションに使用できるインストールされたフォント群を示す FontFamilyオブジェクトを取得
 		Dim ff As FontFamily, kanjiFlag As Boolean = False, i As Integer
-		Dim fontFamilies As FontFamily()
-		fontFamilies = isml.Families
-		For Each ff In fontFamilies
+		For Each ff In isml.Families
 			For i = 1 To ff.Name.Length
 				' Asc gives a negative value for a double-byte character under a Japanese ANSI
 				' code page, so only families whose name holds such characters are listed; on

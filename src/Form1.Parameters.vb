@@ -10,7 +10,7 @@ Partial Public Class Form1
     ''' the same face.
     ''' </summary>
     Private Sub resetPrmSize()
-        Dim Mincho As Object = "ＭＳ ゴシック"
+        Dim Gothic As Object = "ＭＳ ゴシック"
         '表示データの次数に関するパラメータ
         NumericUpDownWidthKose.Value = 2
         NumericUpDownWidthMoon.Value = 3
@@ -24,13 +24,13 @@ Partial Public Class Form1
         NumericUpDownSizeKisetsu.Value = 4
         NumericUpDownSizeMoon.Value = 4
         'フォント一覧
-        ComboBoxFontSeiza.SelectedItem = Mincho
-        ComboBoxFontKose.SelectedItem = Mincho
-        ComboBoxFontKisetsu.SelectedItem = Mincho
-        ComboBoxFontMoon.SelectedItem = Mincho
-        ComboBoxFontL.SelectedItem = Mincho
-        ComboBoxFontM.SelectedItem = Mincho
-        ComboBoxFontS.SelectedItem = Mincho
+        ComboBoxFontSeiza.SelectedItem = Gothic
+        ComboBoxFontKose.SelectedItem = Gothic
+        ComboBoxFontKisetsu.SelectedItem = Gothic
+        ComboBoxFontMoon.SelectedItem = Gothic
+        ComboBoxFontL.SelectedItem = Gothic
+        ComboBoxFontM.SelectedItem = Gothic
+        ComboBoxFontS.SelectedItem = Gothic
 
         'サイズ
         NumericUpDownSizeHoui.Value = 10
@@ -38,10 +38,10 @@ Partial Public Class Form1
         NumericUpDownSizeM.Value = 15
         NumericUpDownSizeS.Value = 8
         'フォント一覧
-        ComboBoxFontHoui.SelectedItem = Mincho
-        ComboBoxFontL.SelectedItem = Mincho
-        ComboBoxFontM.SelectedItem = Mincho
-        ComboBoxFontS.SelectedItem = Mincho
+        ComboBoxFontHoui.SelectedItem = Gothic
+        ComboBoxFontL.SelectedItem = Gothic
+        ComboBoxFontM.SelectedItem = Gothic
+        ComboBoxFontS.SelectedItem = Gothic
 
         'サイズ
         NumericUpDownSizeJi.Value = 10
@@ -49,10 +49,10 @@ Partial Public Class Form1
         NumericUpDownSizeGatsu.Value = 10
         NumericUpDownSizeNichi.Value = 5
         'フォント一覧
-        ComboBoxFontJi.SelectedItem = Mincho
-        ComboBoxFontFun.SelectedItem = Mincho
-        ComboBoxFontGatsu.SelectedItem = Mincho
-        ComboBoxFontNichi.SelectedItem = Mincho
+        ComboBoxFontJi.SelectedItem = Gothic
+        ComboBoxFontFun.SelectedItem = Gothic
+        ComboBoxFontGatsu.SelectedItem = Gothic
+        ComboBoxFontNichi.SelectedItem = Gothic
 
 
         '太さパラメータ
@@ -223,11 +223,6 @@ Partial Public Class Form1
         ' as the coordinate text in brackets.
         Label1.Text = (myLocations.ken(idx, 0) + myLocations.shi(idx, jdx) + "(" + myLocations.tokeiHokui(idx, jdx) + ")").Replace("E", "東経").Replace("N", "北緯").Replace("°", "度").Replace("′", "分").Replace("″", "秒")
 
-        Dim month As String
-        Dim year As String
-
-        year = CType(ComboBoxYear.SelectedItem, String)
-        month = CType(ComboBoxMonth.SelectedItem, String)
         ' The selected year item must convert to an Integer. A non-numeric item throws here.
         myMelleno.year = CType(ComboBoxYear.SelectedItem, Integer)
         ' "--" means no month and is stored as 0. It has to be tested before the Integer
@@ -368,14 +363,14 @@ Partial Public Class Form1
 
         ' The style is passed on as the combo index, so reordering the combo items changes the
         ' drawn style.
-        myMelleno.seizu.seiza.style = CType(ComboBoxStyleSeiza.SelectedIndex, Integer)
-        myMelleno.seizu.seiza.KisetsuStyle = CType(ComboBoxStyleKisetsu.SelectedIndex, Integer)
+        myMelleno.seizu.seiza.style = ComboBoxStyleSeiza.SelectedIndex
+        myMelleno.seizu.seiza.KisetsuStyle = ComboBoxStyleKisetsu.SelectedIndex
 
-        myMelleno.seizu.koudou.style = CType(ComboBoxStyleKodo.SelectedIndex, Integer)
-        myMelleno.seizu.sekidou.style = CType(ComboBoxStyleSekido.SelectedIndex, Integer)
+        myMelleno.seizu.koudou.style = ComboBoxStyleKodo.SelectedIndex
+        myMelleno.seizu.sekidou.style = ComboBoxStyleSekido.SelectedIndex
 
-        myMelleno.seizu.sekii.style = CType(ComboBoxStyleSekkeiSekii.SelectedIndex, Integer)
-        myMelleno.seizu.sekkei.style = CType(ComboBoxStyleSekkeiSekii.SelectedIndex, Integer)
+        myMelleno.seizu.sekii.style = ComboBoxStyleSekkeiSekii.SelectedIndex
+        myMelleno.seizu.sekkei.style = ComboBoxStyleSekkeiSekii.SelectedIndex
 
     End Sub
 
@@ -463,7 +458,7 @@ Partial Public Class Form1
             Case "B5の最大"
                 myMelleno.paper = "B5"
                 myMelleno.zahyo.width = CType((B5Width - cutNumber) * mmToPx, Integer) 'このセル全体の幅の設定
-                myMelleno.zahyo.height = CType((255 - cutNumber) * mmToPx, Integer)
+                myMelleno.zahyo.height = CType((B5Height - cutNumber) * mmToPx, Integer)
 
                 ' For the paper cases the radius is derived, not read. For A3, 296 less cutNumber
                 ' 8 gives 288 mm, half is 144 mm, and a 10 mm frame leaves a 134 mm radius, all
@@ -473,27 +468,26 @@ Partial Public Class Form1
 
                 myMelleno.paper = "A4"
                 myMelleno.zahyo.width = CType((A4Width - cutNumber) * mmToPx, Integer) 'このセル全体の幅の設定
-                myMelleno.zahyo.height = CType((296 - cutNumber) * mmToPx, Integer)
+                myMelleno.zahyo.height = CType((A4Height - cutNumber) * mmToPx, Integer)
                 myMelleno.zahyo.seiyaR = CType((myMelleno.zahyo.width / 2) - myMelleno.zahyo.wakuWidth, Integer)
 
             Case "B4の最大"
 
                 myMelleno.paper = "B4"
-                ' The B4 width reuses the 255 of the B5 height, and A3 below reuses the 296 of the
-                ' A4 height. Each cell is cutNumber smaller than these figures in both directions.
-                myMelleno.zahyo.width = CType((255 - cutNumber) * mmToPx, Integer) 'このセル全体の幅の設定
-                myMelleno.zahyo.height = CType((B4Hight - cutNumber) * mmToPx, Integer)
+                ' Each cell is cutNumber smaller than the paper in both directions.
+                myMelleno.zahyo.width = CType((B4Width - cutNumber) * mmToPx, Integer) 'このセル全体の幅の設定
+                myMelleno.zahyo.height = CType((B4Height - cutNumber) * mmToPx, Integer)
                 myMelleno.zahyo.seiyaR = CType((myMelleno.zahyo.width / 2) - myMelleno.zahyo.wakuWidth, Integer)
             Case "A3の最大"
                 myMelleno.paper = "A3"
-                myMelleno.zahyo.width = CType((296 - cutNumber) * mmToPx, Integer) 'このセル全体の幅の設定
-                myMelleno.zahyo.height = CType((A3Hight - cutNumber) * mmToPx, Integer)
+                myMelleno.zahyo.width = CType((A3Width - cutNumber) * mmToPx, Integer) 'このセル全体の幅の設定
+                myMelleno.zahyo.height = CType((A3Height - cutNumber) * mmToPx, Integer)
                 myMelleno.zahyo.seiyaR = CType((myMelleno.zahyo.width / 2) - myMelleno.zahyo.wakuWidth, Integer)
             Case "cmで指定"
 
                 myMelleno.paper = ""
                 myMelleno.zahyo.seiyaR = CType(NumericUpDownSeiyaR.Value * mmToPx, Integer)  '星座の最大値
-                myMelleno.zahyo.width = CType((myMelleno.zahyo.seiyaR + myMelleno.zahyo.wakuWidth) * 2, Integer)
+                myMelleno.zahyo.width = (myMelleno.zahyo.seiyaR + myMelleno.zahyo.wakuWidth) * 2
                 ' Height is width times the square root of two, the portrait proportion of A and B
                 ' paper. A 100 mm radius with a 10 mm frame gives a width of 220 mm and a height
                 ' of about 311 mm.

@@ -289,12 +289,12 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
-        Dim iZoom As String
+        Dim strZoom As String
 
-        iZoom = ComboBox1.SelectedItem
+        strZoom = ComboBox1.SelectedItem
         ' Items are read as a number followed by one trailing character. The last character is
         ' dropped, parsed with Val and divided by 100, so "150%" gives a zoom of 1.5.
-        myMelleno.zoom = Val(Mid(iZoom, 1, Len(iZoom) - 1)) / 100
+        myMelleno.zoom = Val(Mid(strZoom, 1, Len(strZoom) - 1)) / 100
         setPictureBox()
         ' Focus moves off the combo to the chart picture box, so arrow keys or the wheel no longer
         ' change this combo.
@@ -548,7 +548,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub UsrConColorNameHoui_select(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsrConColorHoui.ColorSelected
+    Private Sub UsrConColorHoui_select(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsrConColorHoui.ColorSelected
         If (UsrConColorHoui.selectedIndex = 5) And (F_SetCntrl = False) Then
             If (ColorDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
                 UsrConColorHoui.color5 = ColorDialog1.Color

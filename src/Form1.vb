@@ -209,20 +209,20 @@ Partial Public Class Form1
     ''' close to Root2.
     ''' </summary>
     Const A4Width As Integer = 209
-    Const A4Hight As Integer = 296
+    Const A4Height As Integer = 296
     ''' <summary>
-    ''' A3Width equals A4Hight, so an A3 sheet is two of these A4 sheets side by side. 419 is one
+    ''' A3Width equals A4Height, so an A3 sheet is two of these A4 sheets side by side. 419 is one
     ''' more than 2 × 209.
     ''' </summary>
     Const A3Width As Integer = 296
-    Const A3Hight As Integer = 419
+    Const A3Height As Integer = 419
     ''' <summary>
-    ''' B5 and B4 follow the same halving: B4Width equals B5Hight, and 361 / 255 ≈ 1.416.
+    ''' B5 and B4 follow the same halving: B4Width equals B5Height, and 361 / 255 ≈ 1.416.
     ''' </summary>
     Const B5Width As Integer = 180
-    Const B5Hight As Integer = 255
+    Const B5Height As Integer = 255
     Const B4Width As Integer = 255
-    Const B4Hight As Integer = 361
+    Const B4Height As Integer = 361
 
     'パネルのスクロール制御部
     Private pntDrag As Point

@@ -150,8 +150,8 @@ Public Class Melleno
         ' idoKeido, year, month and location are pushed into myMado on each call, replacing
         ' anything set through the mado property.
         myMado.idoKeido = myIdoKeido
-        myMado.year = CInt(intYear.ToString)
-        myMado.month = CInt(intMonth.ToString)
+        myMado.year = intYear
+        myMado.month = intMonth
         myMado.location = myLocation
         myMado.draw(True, g, sngZoom)
         myUserLines.draw(2, g, sngZoom)
@@ -159,8 +159,8 @@ Public Class Melleno
     End Sub
     Public Sub drawNantenMado(ByVal g As System.Drawing.Graphics)
         myMado.idoKeido = myIdoKeido
-        myMado.year = CInt(intYear.ToString)
-        myMado.month = CInt(intMonth.ToString)
+        myMado.year = intYear
+        myMado.month = intMonth
         myMado.location = myLocation
         myMado.draw(False, g, sngZoom)
         myUserLines.draw(4, g, sngZoom)

@@ -10,7 +10,7 @@ Public Class DrawingTests
         f.ComboBoxLineStyleOnBar.SelectedIndex = 3
         Run(f, "MenuButtonLine")
         Run(f, "PictureBoxZentenMado_MouseDown", f, Mouse(70, 35))
-        Run(f, "PictureBoxEntenMado_MouseUp", f, Mouse(140, 70))
+        Run(f, "PictureBoxZentenMado_MouseUp", f, Mouse(140, 70))
         Run(f, "MenuButtonLine")
         Run(f, "MenuButtonText")
         Run(f, "PictureBoxNanten_MouseDown", f, Mouse(70, 70))
@@ -105,7 +105,7 @@ Public Class DrawingTests
         f.Show()
         Run(f, "MenuButtonText")
         Run(f, "PictureBoxZenten_MouseDown", f, Mouse(50, 50))
-        Run(f, "PictureBox1_Click", f, EventArgs.Empty)
+        Run(f, "PictureBoxZenten_Click", f, EventArgs.Empty)
         Assert.True(f.TextBox1.Focused)
         f.Close()
     End Sub
