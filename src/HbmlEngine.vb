@@ -15,7 +15,7 @@ Public Class HbmlEngine
   Dim rxpAttrib As System.Text.RegularExpressions.Regex
   Dim mtcTag As System.Text.RegularExpressions.Match
   Dim mtcAttrib As System.Text.RegularExpressions.Match
-  Dim strTest As String
+  Dim strAttribValue As String
   Dim strTagName As String
   Dim strAttribName As String
   Dim strValue As String
@@ -53,8 +53,8 @@ System.Text.RegularExpressions.RegexOptions.Compiled)
 
     cnt += 1
     strAttribName = mtcAttrib.Groups.Item(1).Value
-    strTest = mtcAttrib.Groups.Item(2).Value
-    strRet(cnt) = strTagName & ";" & strAttribName & ";" & strTest
+    strAttribValue = mtcAttrib.Groups.Item(2).Value
+    strRet(cnt) = strTagName & ";" & strAttribName & ";" & strAttribValue
 
     mtcAttrib = mtcAttrib.NextMatch
    Loop

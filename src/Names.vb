@@ -56,10 +56,9 @@ Public Class Names
             FileClose(intHandle)
         Catch ex As Exception
             FileClose(intHandle)
-            Dim tmp As String = My.Resources.NAMES
             ' Splitting on CR alone leaves a LF at the start of each piece. Val skips that LF, so
             ' the numeric first field still parses.
-            Dim strNames() As String = tmp.Split(Chr(13))
+            Dim strNames() As String = My.Resources.NAMES.Split(Chr(13))
             ' Elements 0 and UBound are never read. For example, 5 pieces (indexes 0 to 4) give
             ' Num = 3, and entries 1 to 3 are loaded.
             Dim Num As Integer = strNames.GetUpperBound(0) - 1
@@ -306,7 +305,7 @@ Public Class Names
                 Dim tmpSekkeiSekii As stcSekkeiSekiiZahyo
                 tmpSekkeiSekii = clsName(cnt).sekkeiSekii
                 Dim tmpOffset As Integer = clsName(cnt).offset
-                Dim tmpDirdection As String = clsName(cnt).direction
+                Dim tmpDirection As String = clsName(cnt).direction
                 Dim tmpName As String = clsName(cnt).name
                 Dim tmpType As Integer = clsName(cnt).type
 
@@ -341,7 +340,7 @@ Public Class Names
                     Or tmpType = 0 And bolSeizaShow Then
 
                     ' CInt rounds a fractional size half to even, for example 4.5 becomes 4.
-                    drawText(zenOrNan, tmpName, fontColor, CInt(fontSize), fontName, tmpDirdection, tmpOffset, tmpSekkeiSekii, g, zoom)
+                    drawText(zenOrNan, tmpName, fontColor, CInt(fontSize), fontName, tmpDirection, tmpOffset, tmpSekkeiSekii, g, zoom)
                 End If
             End If
         Next
@@ -359,7 +358,7 @@ Public Class Names
         Dim brush As New SolidBrush(fontColor)
         Dim dx As Double
         Dim dy As Double
-        Dim rtotate As Integer
+        Dim intRotate As Integer
         Dim ctrlx As Integer
         Dim ctrly As Integer
 
@@ -428,7 +427,7 @@ Public Class Names
             ctrlx = CInt(myZahyo.toMelleno(sekkeisekii).X * zoom)
             ctrly = CInt(myZahyo.toMelleno(sekkeisekii).Y * zoom)
             ' Hours times 15 gives degrees; for example, 6 h gives 180 + 90 = 270.
-            rtotate = CInt((180.0# + sekkeisekii.sekkeiJi * 15.0#))
+            intRotate = CInt(180.0# + sekkeisekii.sekkeiJi * 15.0#)
         Else
             ' In this view the signs are reversed, so the label is pushed the opposite way.
             sekkeisekii.sekkeiJi -= dx * 12.0# / (Math.PI * myZahyo.seiyaR * (90.0# - sekkeisekii.sekiiDo) / 180.0#) / 4.0#
@@ -436,7 +435,7 @@ Public Class Names
             ctrlx = CInt(myZahyo.toNanten(sekkeisekii).X * zoom)
             ctrly = CInt(myZahyo.toNanten(sekkeisekii).Y * zoom)
             ' For example, 6 h gives −90 degrees.
-            rtotate = CInt((-sekkeisekii.sekkeiJi * 15.0#))
+            intRotate = CInt(-sekkeisekii.sekkeiJi * 15.0#)
         End If
 
         ' The anchor is already scaled by zoom, so the rotation centre matches the pixel space
@@ -444,7 +443,7 @@ Public Class Names
         ctrlPoint = New PointF(ctrlx, ctrly)
 
         matRotate.Reset()
-        matRotate.RotateAt(rtotate, ctrlPoint, Drawing2D.MatrixOrder.Append)
+        matRotate.RotateAt(intRotate, ctrlPoint, Drawing2D.MatrixOrder.Append)
 
         matSave.Dispose()
         ' g.Transform returns a copy, so disposing matSave after restoring it does not affect g.

@@ -8,32 +8,32 @@ Imports Tenmon
 ''' </summary>
 Public Class Seiza
     Public Sub New(ByVal fileName As String, ByVal koses As Koses)
-        Dim strBrace As String = ""
-        Dim cnt As Integer
+        Dim strRow As String = ""
+        Dim fn As Integer
         Dim intRow As Integer
         Try
-            cnt = FreeFile()
-            FileOpen(cnt, "data\" & fileName, OpenMode.Input, OpenAccess.Default, OpenShare.Default)
+            fn = FreeFile()
+            FileOpen(fn, "data\" & fileName, OpenMode.Input, OpenAccess.Default, OpenShare.Default)
 
             intRow = 0
-            Do Until EOF(cnt)
+            Do Until EOF(fn)
                 ' Input stops at a comma unless the field is quoted, so each row must be quoted to
                 ' arrive whole for the Split in draw.
-                Input(cnt, strBrace)
+                Input(fn, strRow)
 
-                strBrace = RTrim(strBrace)
+                strRow = RTrim(strRow)
                 'commentout
-                If Left(strBrace, 1) <> ":" Then
+                If Left(strRow, 1) <> ":" Then
                     intRow = intRow + 1
                     ' Rows are stored at 1 to 200. A 201st row throws, and the whole list is
                     ' replaced by the built-in one.
-                    strSeiza(intRow) = strBrace
+                    strSeiza(intRow) = strRow
                 End If
             Loop
             intSeizaNum = intRow
-            FileClose(cnt)
+            FileClose(fn)
         Catch ex As Exception
-            FileClose(cnt)
+            FileClose(fn)
             ' As in Names, elements 0 and UBound of the split resource are never drawn.
             Me.strSeiza = My.Resources.CONS_YALE.Split(Chr(13))
             intSeizaNum = strSeiza.GetUpperBound(0) - 1
@@ -151,8 +151,8 @@ Public Class Seiza
     Public Sub draw(ByVal zenOrNan As Boolean, ByVal g As Graphics, ByVal zoom As Double)
         ' zenorNan==true Then 赤道を前面に(Z軸正方向から見たとき)
 
-        Dim r1 As Integer, r2 As Integer
-        Dim i As Integer, j As Integer, cnt As Integer
+        Dim x1 As Integer, y1 As Integer
+        Dim x2 As Integer, y2 As Integer, cnt As Integer
 
         Dim penWork As Pen
 
@@ -183,7 +183,7 @@ Public Class Seiza
         End Select
 
 
-        Dim ign As Integer
+        Dim intRow As Integer
 
         Dim prevKose As Integer
         Dim kose As Integer
@@ -193,12 +193,12 @@ Public Class Seiza
         Dim sabun As Single
 
         Dim str() As String
-        For ign = 1 To intSeizaNum
+        For intRow = 1 To intSeizaNum
 
             kose = 0
             prevKose = 0
 
-            str = strSeiza(ign).Split(","c)
+            str = strSeiza(intRow).Split(","c)
             ' Only type 1 (with show) and type 3 (with KisetsuShow) are drawn. Rows of any other
             ' type are skipped.
             If (bolShow And CDbl(str(0)) = 1.0#) Or (bolKisetsuShow And CDbl(str(0)) = 3.0#) Then
@@ -209,11 +209,11 @@ Public Class Seiza
                     penWork = penKisetsu
                 End If
 
-                For cnt = 1 To CInt(str.GetUpperBound(0))
+                For cnt = 1 To str.GetUpperBound(0)
                     ' A 0, whether from an empty or non-numeric field or from a star fainter than
                     ' tokyuMin, breaks the chain. For example, "1,10,11,0,12,13" draws 10–11 and
                     ' 12–13 only.
-                    kose = CInt(Val((str(cnt))))
+                    kose = CInt(Val(str(cnt)))
                     If myKoses(kose).tokyu > intTokyuMin Then kose = 0
 
                     If kose <> 0 And prevKose <> 0 Then
@@ -234,22 +234,22 @@ Public Class Seiza
                             ' segment is drawn only if sp1 has positive declination.
                             If sabun < 2 OrElse sp1.sekiiDo > 0.0# Then
 
-                                r1 = CInt(myZahyo.toMelleno(sp1).X * zoom)
-                                r2 = CInt(myZahyo.toMelleno(sp1).Y * zoom)
-                                i = CInt(myZahyo.toMelleno(sp2).X * zoom)
-                                j = CInt(myZahyo.toMelleno(sp2).Y * zoom)
-                                g.DrawLine(penWork, r1, r2, i, j)
+                                x1 = CInt(myZahyo.toMelleno(sp1).X * zoom)
+                                y1 = CInt(myZahyo.toMelleno(sp1).Y * zoom)
+                                x2 = CInt(myZahyo.toMelleno(sp2).X * zoom)
+                                y2 = CInt(myZahyo.toMelleno(sp2).Y * zoom)
+                                g.DrawLine(penWork, x1, y1, x2, y2)
                             End If
                         Else
                             ' In this view the span limit is 6 h, and a wide segment is kept only
                             ' if sp1's declination is below 60.
                             If sabun < 6 OrElse sp1.sekiiDo < 60.0# Then
-                                r1 = CInt(myZahyo.toNanten(sp1).X * zoom)
-                                r2 = CInt(myZahyo.toNanten(sp1).Y * zoom)
-                                i = CInt(myZahyo.toNanten(sp2).X * zoom)
-                                j = CInt(myZahyo.toNanten(sp2).Y * zoom)
+                                x1 = CInt(myZahyo.toNanten(sp1).X * zoom)
+                                y1 = CInt(myZahyo.toNanten(sp1).Y * zoom)
+                                x2 = CInt(myZahyo.toNanten(sp2).X * zoom)
+                                y2 = CInt(myZahyo.toNanten(sp2).Y * zoom)
 
-                                g.DrawLine(penWork, r1, r2, i, j)
+                                g.DrawLine(penWork, x1, y1, x2, y2)
                             End If
 
                         End If

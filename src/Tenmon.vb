@@ -288,13 +288,13 @@ Public Class Koudou
         End Set
     End Property
 
-    Public Overloads Sub draw(ByVal zeneten As Boolean, ByVal g As Graphics, ByVal zoom As Double)
+    Public Overloads Sub draw(ByVal zenOrNan As Boolean, ByVal g As Graphics, ByVal zoom As Double)
         Dim sKaiten, sChokkaku As Single
         Dim x2, y2 As Integer
         Dim lastX2, lastY2 As Integer
         Dim Di As Integer
         Dim Pi As Double = System.Math.PI
-        Dim sekkeiJi, sekiiDo As Single
+        Dim sekiiRad, koukeiRad As Single
         Dim shazi As Single
         Dim sekkeisekii As stcSekkeiSekiiZahyo
         Dim pen1 As New System.Drawing.Pen(clrColor, intWidth)
@@ -315,10 +315,10 @@ Public Class Koudou
 
         ' 181 points in 2° steps. The 360° point repeats 0°, so the curve closes.
         For Di = 0 To 360 Step 2
-            sekiiDo = Di * pi / 180
+            koukeiRad = Di * pi / 180
             ' Atan only returns -90°..90°. The branches below add 180° for 90 ≤ Di < 270 so the
             ' angle stays in Di's half of the circle.
-            sChokkaku = Math.Atan(-Math.Tan(sekiiDo) * Math.Sin(shazi))
+            sChokkaku = Math.Atan(-Math.Tan(koukeiRad) * Math.Sin(shazi))
 
             If Di < 90 Then
                 sKaiten = sChokkaku
@@ -331,15 +331,15 @@ Public Class Koudou
             End If
 
 
-            ' In the zeneten False branch both angles are negated before the same toMelleno
+            ' In the zenOrNan False branch both angles are negated before the same toMelleno
             ' projection.
-            sekkeiJi = Math.Atan(-Math.Sin(sKaiten) / Math.Tan(shazi))
-            If zeneten Then
-                sekkeisekii.setRadValue(sKaiten, sekkeiJi)
+            sekiiRad = Math.Atan(-Math.Sin(sKaiten) / Math.Tan(shazi))
+            If zenOrNan Then
+                sekkeisekii.setRadValue(sKaiten, sekiiRad)
                 x2 = (myZahyo.toMelleno(sekkeisekii).x * zoom)
                 y2 = (myZahyo.toMelleno(sekkeisekii).y * zoom)
             Else
-                sekkeisekii.setRadValue(-sKaiten, -sekkeiJi)
+                sekkeisekii.setRadValue(-sKaiten, -sekiiRad)
                 x2 = (myZahyo.toMelleno(sekkeisekii).x * zoom)
                 y2 = (myZahyo.toMelleno(sekkeisekii).y * zoom)
             End If
@@ -386,8 +386,6 @@ Public Class Koses
         Dim str() As String
         Dim tokyu As Integer
         Dim i As Integer, k As Integer, j As Integer
-        Dim businX As Single
-        Dim businY As Single
 
         Dim strAraki As String = ""
         Dim strBusin As String = ""
@@ -479,9 +477,6 @@ Public Class Koses
                 clsKose(i).sekii.setDMS(strKeii)
                 clsKose(i).sekkei.setHM(strBusin)
                 clsKose(i).spectrum = strSpectrum
-
-                businY = clsKose(i).sekkei.ji
-                businX = clsKose(i).sekii.deg
             Next
 
             ' k tracks the highest star number, so stars numbered above the line count are still
@@ -717,7 +712,7 @@ Public Class Koses
 
             ' Skips stars fainter than minTokyu and slots whose sekiiDo, sekkeiJi and tokyu are
             ' all 0.
-            If CInt(clsKose(i).tokyu) <= intMinTokyu And (clsKose(i).sekkeiSekii.sekiiDo <> 0 Or clsKose(i).sekkeiSekii.sekkeiJi <> 0 Or clsKose(i).tokyu <> 0) Then
+            If clsKose(i).tokyu <= intMinTokyu And (clsKose(i).sekkeiSekii.sekiiDo <> 0 Or clsKose(i).sekkeiSekii.sekkeiJi <> 0 Or clsKose(i).tokyu <> 0) Then
                 If Me.showSpectrum Then
                     If clsKose(i).spectrum = "N" Then
                         pen1.Color = clrColor
@@ -936,12 +931,12 @@ Public Class Tenmon
     End Function
     Public Function greenwichKoseJi(ByVal gregorianDayJST As Date) As Double
         ''グリニッジ恒星時(時)
-        Dim J2000 As Double = mJulianDayTime(gregorianDayJST)
+        Dim mjd As Double = mJulianDayTime(gregorianDayJST)
         Dim c As Double   ''恒星時(日単位)
         Dim t As Double   ''日の小数部
         ' This counts sidereal days since MJD 40000 and keeps only the fraction. Int floors, so t
         ' is in [0, 1) even when c is negative, and the result is in [0, 24) hours.
-        c = 0.67239 + 1.00273781 * (J2000 - 40000)
+        c = 0.67239 + 1.00273781 * (mjd - 40000)
         t = c - Int(c)  ''整数以下の少数に変換する
         Return t * 24  ''時数に変換する
     End Function
@@ -960,25 +955,22 @@ Public Class Tenmon
         Dim h As Integer = gregorianDayJST.Hour
         Dim m As Integer = gregorianDayJST.Minute
         Dim s As Integer = gregorianDayJST.Second
-        Dim t As Double
         ' This estimate is 58 s at 1990 plus 0.8 s per year, so 2020 gives 82 s. The hour part is
         ' negative before 09:00 JST.
         Dim dt As Double = 58 + 0.8 * (y - 1990)    ''1990年を基準とした年0.8秒の補正
-        t = (h - 9) + m / 60 + (s + dt) / 3600    ''時差調整をする
-        Return t
+        Return (h - 9) + m / 60 + (s + dt) / 3600    ''時差調整をする
     End Function
     Public Function T(ByVal gregorianDayJST As Date) As Double
         ''J2000.0からのユリウス世紀数
         Dim dt As Double = rikigakuJi(gregorianDayJST)
-        Dim j2000 As Double = julianDay(gregorianDayJST)
+        Dim jd As Double = julianDay(gregorianDayJST)
         ' Here 876600 is the number of hours in a Julian century (36525 × 24). julianDay supplies
         ' the 0h UT date part.
-        Dim jc As Double = (j2000 - 2451545#) / 36525 + dt / 876600
-        Return jc
+        Return (jd - 2451545#) / 36525 + dt / 876600
     End Function
-    Public Function jikakuDo(ByVal gregorianDayJST As Date, ByVal tokeiDo As Double, ByVal sekikeiJi As Double) As Double
+    Public Function jikakuDo(ByVal gregorianDayJST As Date, ByVal tokeiDo As Double, ByVal sekkeiJi As Double) As Double
         ''地方恒星時と赤経から時角(度)を求める
-        Return chihoKoseJi(gregorianDayJST, tokeiDo) * 15 - (sekikeiJi * 15)
+        Return chihoKoseJi(gregorianDayJST, tokeiDo) * 15 - (sekkeiJi * 15)
     End Function
     Public Function getsurei(ByVal gregorianDayJST As Date) As Integer
         ''月齢を求める
@@ -1009,30 +1001,28 @@ Public Class Tenmon
         Dim D As Double     ''高度角の正弦
         Dim kodo As Double      ''高度角α
         Dim howi As Double      ''方位角β
-        Dim cHoukaku As Double      ''時角Rad
+        Dim cJikaku As Double      ''時角Rad
         Dim cHokui As Double        ''北緯Rad
-        Dim cSekkei As Double      ''赤緯Rad
-        Const JIKOMEN As Double = Math.PI   ''円周率
+        Dim cSekii As Double      ''赤緯Rad
         Dim stcz As stcChiheiZahyo  ''戻り値
 
         ''ラジアン変換
-        cSekkei = (sekiiDo / 180) * JIKOMEN ''赤緯Rad    
-        Dim cSokkeiSekkei As Double = ((sekkeiJi * 15) / 180) * JIKOMEN    ''赤経Rad
-        cHokui = (hokuiDo / 180) * JIKOMEN  ''北緯Rad
-        cHoukaku = (jikakuDo(gregorianDayJST, tokeiDo, sekkeiJi) / 180) * JIKOMEN   ''時角Rad
+        cSekii = (sekiiDo / 180) * Math.PI ''赤緯Rad    
+        cHokui = (hokuiDo / 180) * Math.PI  ''北緯Rad
+        cJikaku = (jikakuDo(gregorianDayJST, tokeiDo, sekkeiJi) / 180) * Math.PI   ''時角Rad
 
         ' A and C are cos(alt)·sin(az) and cos(alt)·cos(az). So Atan2 gives the azimuth from
         ' north, positive toward east.
-        A = -Math.Cos(cSekkei) * Math.Sin(cHoukaku)
-        C = Math.Cos(cHokui) * Math.Sin(cSekkei) - Math.Sin(cHokui) * Math.Cos(cSekkei) * Math.Cos(cHoukaku)
-        D = Math.Sin(cHokui) * Math.Sin(cSekkei) + Math.Cos(cHokui) * Math.Cos(cSekkei) * Math.Cos(cHoukaku)
+        A = -Math.Cos(cSekii) * Math.Sin(cJikaku)
+        C = Math.Cos(cHokui) * Math.Sin(cSekii) - Math.Sin(cHokui) * Math.Cos(cSekii) * Math.Cos(cJikaku)
+        D = Math.Sin(cHokui) * Math.Sin(cSekii) + Math.Cos(cHokui) * Math.Cos(cSekii) * Math.Cos(cJikaku)
         howi = Math.Atan2(A, C)     ''方位角β
         B = Math.Cos(howi)
         ' C / B recovers cos(alt), so this gives the altitude as an angle between -90° and 90°.
         kodo = Math.Atan2(D, C / B)     '高度角α
         ' The azimuth is returned in hours between -12 and 12; multiply by 15 for degrees.
-        stcz.hoiJi = (howi / JIKOMEN) * 12    ''時数に変換する
-        stcz.kodoDo = (kodo / JIKOMEN) * 180    ''度数に変換する
+        stcz.hoiJi = (howi / Math.PI) * 12    ''時数に変換する
+        stcz.kodoDo = (kodo / Math.PI) * 180    ''度数に変換する
         Return stcz
     End Function
     Public Function setChihei(ByVal houiJi As Integer, ByVal kodoDo As Integer) As stcChiheiZahyo
