@@ -73,8 +73,8 @@ Public Class Chihei
         Dim pi As Double = Math.PI
         Dim ang As Integer
         Dim cosH, cosW, cosA, sinA, tanH, tanW, tanA As Double
-        Dim hokuiDo1 As Double
-        Dim x, y, tmpr, ofsx, ofsy As Integer
+        Dim hokuiRad As Double
+        Dim x, y As Integer
 
         Dim Tohayami As Tenmon.stcSekkeiSekiiZahyo
 
@@ -84,11 +84,7 @@ Public Class Chihei
 
         Dim plot(359) As PointF
 
-        hokuiDo1 = sngHokuiDo * pi / 180
-
-        ofsx = myZahyo.x0
-        ofsy = myZahyo.y0
-        tmpr = myZahyo.seiyaR
+        hokuiRad = sngHokuiDo * pi / 180
 
         Dim am As Double = pi / 2
         Dim as1 As Double
@@ -100,8 +96,8 @@ Public Class Chihei
         For ang = 0 To 359
             as1 = pi * ang / 180
 
-            cosA = Math.Sin(hokuiDo1) * Math.Cos(am) - Math.Cos(hokuiDo1) * Math.Sin(am) * Math.Cos(as1)
-            cosW = Math.Cos(hokuiDo1) * Math.Cos(am) + Math.Sin(hokuiDo1) * Math.Sin(am) * Math.Cos(as1)
+            cosA = Math.Sin(hokuiRad) * Math.Cos(am) - Math.Cos(hokuiRad) * Math.Sin(am) * Math.Cos(as1)
+            cosW = Math.Cos(hokuiRad) * Math.Cos(am) + Math.Sin(hokuiRad) * Math.Sin(am) * Math.Cos(as1)
             sinA = Math.Sin(am) * Math.Sin(as1)
             tanW = sinA / cosW
             tanA = Math.Atan(tanW)
@@ -124,10 +120,10 @@ Public Class Chihei
             If ang = 0 Then
                 ' At ang 0 the general formula divides 0 by Sin(0), so the altitude is set
                 ' directly: latitude 35 gives 35 - 90 = -55 degrees.
-                as3 = hokuiDo1 - pi / 2
+                as3 = hokuiRad - pi / 2
             ElseIf ang = 180 Then
                 ' At 180 the same division degenerates; latitude 35 gives 90 - 35 = 55 degrees.
-                as3 = pi / 2 - hokuiDo1
+                as3 = pi / 2 - hokuiRad
             Else
                 ' Sin(as2) is zero or near zero at ang 0 and 180, which is why those two altitudes
                 ' are set directly above.
@@ -186,8 +182,8 @@ Public Class Chihei
         Dim pi As Double = Math.PI
         Dim ang As Integer
         Dim cosH, cosW, cosA, sinA, tanH, tanW, tanA As Double
-        Dim hokuiDo1 As Double
-        Dim x, y, ofsx, ofsy As Integer
+        Dim hokuiRad As Double
+        Dim x, y As Integer
 
         Dim Tohayami As Tenmon.stcSekkeiSekiiZahyo
 
@@ -197,10 +193,7 @@ Public Class Chihei
 
         Dim plot(359) As PointF
 
-        hokuiDo1 = sngHokuiDo * pi / 180
-
-        ofsx = 0
-        ofsy = 0
+        hokuiRad = sngHokuiDo * pi / 180
 
         Dim as1 As Double
         Dim am As Double
@@ -228,8 +221,8 @@ Public Class Chihei
                 as1 = (360 - ang) * pi / 180
             End If
 
-            cosA = Math.Sin(hokuiDo1) * Math.Cos(as1) - Math.Cos(hokuiDo1) * Math.Sin(as1) * Math.Cos(am)
-            cosW = Math.Cos(hokuiDo1) * Math.Cos(as1) + Math.Sin(hokuiDo1) * Math.Sin(as1) * Math.Cos(am)
+            cosA = Math.Sin(hokuiRad) * Math.Cos(as1) - Math.Cos(hokuiRad) * Math.Sin(as1) * Math.Cos(am)
+            cosW = Math.Cos(hokuiRad) * Math.Cos(as1) + Math.Sin(hokuiRad) * Math.Sin(as1) * Math.Cos(am)
             sinA = Math.Sin(as1) * Math.Sin(am)
             tanW = sinA / cosW
             tanA = Math.Atan(tanW)
@@ -247,9 +240,9 @@ Public Class Chihei
             If ang = 0 Or ang = 360 Then
                 ' At ang 0 as1 is zero and the general formula degenerates, so the altitude is set
                 ' to minus the latitude directly.
-                as3 = -hokuiDo1
+                as3 = -hokuiRad
             ElseIf ang = 180 Then
-                as3 = pi / 2 - hokuiDo1
+                as3 = pi / 2 - hokuiRad
             Else
                 cosH = Math.Sin(as1) * Math.Sin(am) / Math.Sin(as2)
                 tanH = cosA / cosH
@@ -522,11 +515,11 @@ Public Class Chujis
                          ByVal chujiZoom As Single, ByVal tbzoom As Single)
 
         '不変の中磁石画像を表示モード中磁石サイズ倍率、手動倍率、ズームで拡大／縮小して描画
-        Dim y1 As Integer = CInt(imgChuji.Height * tbzoom * chujiZoom)
+        Dim h As Integer = CInt(imgChuji.Height * tbzoom * chujiZoom)
         ' Only the size is scaled; x and y are used as given.
-        Dim x1 As Integer = CInt(imgChuji.Width * tbzoom * chujiZoom)
+        Dim w As Integer = CInt(imgChuji.Width * tbzoom * chujiZoom)
 
-        g.DrawImage(imgChuji, x, y, x1, y1)
+        g.DrawImage(imgChuji, x, y, w, h)
     End Sub
 
 

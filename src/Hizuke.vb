@@ -102,15 +102,14 @@ Public Class Hizuke
  Public Sub draw(ByVal zenOrNan As Boolean, ByVal g As Drawing.Graphics, ByVal zoom As Single)
 
   Dim Ang As Single  '数字を含むパスの験者角
-  Dim sgnPi As Single = Math.PI
+  Dim sngPi As Single = Math.PI
   Dim myPen As New Drawing.Pen(clrColor)        '罫線のペン
-  Dim myBrush As New Drawing.SolidBrush(clrColor)  '文字列を描画するとき用のブラシ
   Dim intDayCount As Integer = 0                   '積算の日数
   Dim intDayMax As Integer              '2月の日数
   Dim intMonthDays As Integer           'その月の日数
   Dim iGetu, iDay As Integer                       '制御変数
   Dim intSumDays As Integer                        '年間の合計日数
-  Dim hankei As Single
+  Dim chokkei As Single
   Dim sngRad As Single                             '南中を零とする角度
   Dim kyoku As Tenmon.stcSekkeiSekiiZahyo          '計算に使用するための構造体
   Dim toru1, toru2 As Tenmon.stcSekkeiSekiiZahyo '計算に使用するための構造体
@@ -118,7 +117,7 @@ Public Class Hizuke
   Dim bafNichiDai, bafNichiChu, bafNichiSho, bafNichiNa As Single
   Dim bafSho As Single                    'スモールバッファー
   Dim fontPt As Single         '描画する文字のフォントのサイズ（ポイント）
-  Dim stgText As String        '描画する文字列
+  Dim strText As String        '描画する文字列
   Dim toru1HX, toru1HY, toru2HX, toru2HY, toruGatsuHX, toruGatsuHY As Single  '製図尺位座標を描画座標に変換した値
   Dim sngX1, sngY1, sngXHosei, sngYHosei As Single
 
@@ -128,14 +127,13 @@ Public Class Hizuke
   sngY1 = myZahyo.y0 - myZahyo.seiyaR - myZahyo.wakuWidth
   sngXHosei = sngX1 * zoom  '表示座標に変換されたX座標(ズーム対応)
   sngYHosei = sngY1 * zoom  '表示座標に変換されたY座標(ズーム対応)
-  ' Full side length of the square, not a radius.
-  hankei = (myZahyo.seiyaR + myZahyo.wakuWidth) * 2 * zoom   '整約円の外接四角の一辺の長さ(ズーム対応)
-  g.DrawEllipse(myPen, sngXHosei, sngYHosei, hankei, hankei)
+  chokkei = (myZahyo.seiyaR + myZahyo.wakuWidth) * 2 * zoom   '整約円の外接四角の一辺の長さ(ズーム対応)
+  g.DrawEllipse(myPen, sngXHosei, sngYHosei, chokkei, chokkei)
 
   ' Tick lengths are fractions of bafSho measured back from bafGatsu: day 1 uses all of it, days
   ' 10/20/30 a third, 5/15/25 a quarter, other days an eighth. Month labels sit at half.
-  bafSho = sgnPi / myZahyo.seiyaR * myZahyo.wakuWidth
-  bafGatsu = -sgnPi / 2
+  bafSho = sngPi / myZahyo.seiyaR * myZahyo.wakuWidth
+  bafGatsu = -sngPi / 2
 
   bafDai = bafGatsu - bafSho
   bafJun = bafGatsu - bafSho / 2
@@ -179,11 +177,11 @@ Public Class Hizuke
      ' 31 + intDayMax + 21 is the day of year of 21 March, which lands at angle 0. Non-leap
      ' example: 21 June is day 172, so 2π × 92 / 365 = 1.584 rad, about 90.7°. Earlier dates give
      ' negative angles.
-     sngRad = (2 * sgnPi * (intDayCount + iDay - 31 - intDayMax - 21)) / intSumDays    '南中を零とする角度
-     Ang = -180 + sngRad * 180 / sgnPi   '数字の角度
+     sngRad = (2 * sngPi * (intDayCount + iDay - 31 - intDayMax - 21)) / intSumDays    '南中を零とする角度
+     Ang = -180 + sngRad * 180 / sngPi   '数字の角度
     Else                     '前期が偽なら
-     sngRad = (-2 * sgnPi * (intDayCount + iDay - 31 - intDayMax - 21)) / intSumDays    '南中を零とする角度
-     Ang = 180 + sngRad * 180 / sgnPi   '数字の角度
+     sngRad = (-2 * sngPi * (intDayCount + iDay - 31 - intDayMax - 21)) / intSumDays    '南中を零とする角度
+     Ang = 180 + sngRad * 180 / sngPi   '数字の角度
     End If
     If iDay = 1 Then
      bafNichiNa = bafDai
@@ -213,38 +211,38 @@ Public Class Hizuke
     ' number and "月" swap days when zenOrNan is false.
     If zenOrNan = True Then
      If iDay = 13 Then  '文字列を描く処理
-      stgText = "月"
+      strText = "月"
       fontPt = intFontSizeGatsu * zoom
-      drawText(stgText, Ang, toru2HX, toru2HY, fontPt, clrFontColorGatsu, strFontNameGatsu, g)
+      drawText(strText, Ang, toru2HX, toru2HY, fontPt, clrFontColorGatsu, strFontNameGatsu, g)
      End If
      If iDay = 22 Then  '文字列を描く処理
-      stgText = Str(iGetu)
+      strText = Str(iGetu)
       fontPt = intFontSizeGatsu * zoom
-      drawText(stgText, Ang, toru2HX, toru2HY, fontPt, clrFontColorGatsu, strFontNameGatsu, g)
+      drawText(strText, Ang, toru2HX, toru2HY, fontPt, clrFontColorGatsu, strFontNameGatsu, g)
      End If
 
      If iDay = 10 Or iDay = 20 Or iDay = 30 Then
-      stgText = Str(iDay) & "日"
+      strText = Str(iDay) & "日"
       fontPt = intFontSizeNichi * zoom
-      drawText(stgText, Ang, toru1HX, toru1HY, fontPt, clrFontColorNichi, strFontNameNichi, g)
+      drawText(strText, Ang, toru1HX, toru1HY, fontPt, clrFontColorNichi, strFontNameNichi, g)
      End If
     Else
 
      If iDay = 13 Then  '文字列を描く処理
-      stgText = Str(iGetu)
+      strText = Str(iGetu)
       fontPt = intFontSizeGatsu * zoom
-      drawText(stgText, Ang, toru2HX, toru2HY, fontPt, clrFontColorGatsu, strFontNameGatsu, g)
+      drawText(strText, Ang, toru2HX, toru2HY, fontPt, clrFontColorGatsu, strFontNameGatsu, g)
      End If
      If iDay = 22 Then  '文字列を描く処理
-      stgText = "月"
+      strText = "月"
       fontPt = intFontSizeGatsu * zoom
-      drawText(stgText, Ang, toru2HX, toru2HY, fontPt, clrFontColorGatsu, strFontNameGatsu, g)
+      drawText(strText, Ang, toru2HX, toru2HY, fontPt, clrFontColorGatsu, strFontNameGatsu, g)
      End If
 
      If iDay = 10 Or iDay = 20 Or iDay = 30 Then
-      stgText = Str(iDay) & "日"
+      strText = Str(iDay) & "日"
       fontPt = intFontSizeNichi * zoom
-      drawText(stgText, Ang, toru1HX, toru1HY, fontPt, clrFontColorNichi, strFontNameNichi, g)
+      drawText(strText, Ang, toru1HX, toru1HY, fontPt, clrFontColorNichi, strFontNameNichi, g)
      End If
     End If
 
@@ -256,7 +254,6 @@ Public Class Hizuke
   Next
 
   myPen.Dispose()
-  myBrush.Dispose()
  End Sub
 
  ''' <summary>
@@ -284,7 +281,7 @@ ByVal g As Drawing.Graphics)
   ' Near line alignment hangs the text below the point in the rotated frame.
   sf.LineAlignment = StringAlignment.Near
   Dim ff As New FontFamily(fontName)
-  myFont = New Font(ff, CType(size, Single), FontStyle.Regular)
+  myFont = New Font(ff, size, FontStyle.Regular)
 
   pointA = New PointF(x, y)
   myMatrix.Reset()

@@ -116,22 +116,22 @@ Public Class Jikoku
   Dim jiWakuW, jiWakuH, jiWakuD As Single
   Dim jiGoKeika As Single
   Dim strJikoku As String
-  Dim fontSize As Single
+  Dim wakuW As Single
   Dim x, y, w As Single
 
   x = myZahyo.x0             '基本円中心のx座標
   y = myZahyo.y0             '基本円中心のy座標
   intRad = myZahyo.seiyaR    '整約円半径
-  fontSize = myZahyo.wakuWidth  '文字飾り枠幅
+  wakuW = myZahyo.wakuWidth  '文字飾り枠幅
 
   w = CSng((x - intRad) * zoom)   '整約円外接四角の表示座標に変換した左上座標　引数には、ズームオン
   intW = CSng((y - intRad) * zoom)
   intD = CSng(intRad * 2 * zoom)  '整約円外接四角の表示座標に変換した一辺の長さ　引数には、ズームオン
 
 
-  jiWakuW = CSng((x - intRad + fontSize) * zoom)
-  jiWakuH = CSng((y - intRad + fontSize) * zoom)
-  jiWakuD = CSng((intRad - fontSize) * 2 * zoom)
+  jiWakuW = CSng((x - intRad + wakuW) * zoom)
+  jiWakuH = CSng((y - intRad + wakuW) * zoom)
+  jiWakuD = CSng((intRad - wakuW) * 2 * zoom)
 
   g.DrawEllipse(myPen, w, intW, intD, intD)
 
@@ -223,7 +223,7 @@ ByVal g As Drawing.Graphics)
   ' the date ring, which hangs text below the point.
   sf.LineAlignment = StringAlignment.Far
   Dim ff As New FontFamily(fontName)
-  myFont = New Font(ff, CType(size, Single), FontStyle.Regular)
+  myFont = New Font(ff, size, FontStyle.Regular)
 
   pointA = New PointF(x, y)
   myMatrix.Reset()

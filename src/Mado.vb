@@ -210,19 +210,13 @@ Public Class Mado
 	''' stay on top of it. zenOrNan True draws the front side and False the back.
 	''' </summary>
 	Public Sub draw(ByVal zenOrNan As Boolean, ByVal g As Graphics, ByVal zoom As Single)
-		Dim penBlack As New Pen(clrColor)
 		Dim penOuter As New Pen(Drawing.Color.Black)
 		Dim br As New SolidBrush(clrColor)
-		Dim w_out, h_out As Single
 		Dim w_in, h_in As Single
-		Dim w_length, h_length As Single
+		Dim h_length As Single
 		Dim w, h As Single
-		Dim i As Integer
 
 		'透明な窓(黒)
-		w_out = (myZahyo.x0 - myZahyo.seiyaR) * zoom
-		h_out = (myZahyo.y0 - myZahyo.seiyaR) * zoom
-		w_length = myZahyo.seiyaR * 2 * zoom
 		' Top-left corner of the inner window circle, inset from the disc edge by the frame width.
 		' With x0 = 300, seiyaR = 250, wakuWidth = 10 and zoom 1, the corner is at 60.
 		w_in = (myZahyo.x0 - myZahyo.seiyaR + myZahyo.wakuWidth) * zoom
@@ -251,7 +245,6 @@ Public Class Mado
 		End If
 		g.DrawEllipse(penOuter, w, h, 4 * zoom, 4 * zoom)
 		drawNorishiro(zenOrNan, g, zoom)
-		penBlack.Dispose()
 		penOuter.Dispose()
 		br.Dispose()
 	End Sub
@@ -262,7 +255,7 @@ Public Class Mado
 	''' </summary>
 	Private Sub drawNorishiro(ByVal zenOrNan As Boolean, ByVal g As Graphics, ByVal zoom As Double)
 		Dim ix, n As Integer
-		Dim x1, y1, x2, y2, x3, y3, x11, y11, x22, y22 As Single
+		Dim x1, y1, x3, y3, x11, y11, x22, y22 As Single
 		Dim penKurokawa As New Pen(Drawing.Color.Black)
 		Dim ang0 As Single = Math.PI / 4
 		Dim ang	As Single
@@ -270,7 +263,7 @@ Public Class Mado
 		Dim x0, y0, r As Single
 		Dim w As Single
 		Dim w_siro As Single
-		Dim n2, m As Integer
+		Dim n2 As Integer
 		x0 = myZahyo.x0 * zoom
 		y0 = myZahyo.y0 * zoom
 		r = myZahyo.seiyaR
@@ -314,17 +307,13 @@ Public Class Mado
 		Dim br3 As SolidBrush
 		Dim strBuff As String
 		Dim sf As New StringFormat
-		Dim sekiiZahyo As Tenmon.stcSekkeiSekiiZahyo 
 		Dim fontL As Font
 		Dim fontM As Font
 		Dim fontS As Font
-		Dim ang As Single
-		Dim zahyo As PointF
-		Dim degZenGen As Single
+		Dim ji As Single
 		Dim sizeL As Single
 		Dim sizeM As Single
 		Dim sizeS As Single
-		zahyo = New PointF
 
 		br = New SolidBrush(clrFontColorL)
 		br2 = New SolidBrush(clrFontColorM)
@@ -350,7 +339,7 @@ Public Class Mado
 		strBuff = strBuff & myLocation.ken & myLocation.shi & "版 星座早見盤"
 		' The title runs along the rim from hour −4 toward decreasing hours. The returned hour is
 		' where it ended, and the legend continues from there.
-		ang = drawTextArc(strBuff, -4, -90, intFontSizeM, strFontNameM, clrFontColorM, g, zoom)
+		ji = drawTextArc(strBuff, -4, -90, intFontSizeM, strFontNameM, clrFontColorM, g, zoom)
 		strBuff = "(" & myLocation.tokeiHokui & ")"
 		' The replacements run before the legend is appended, so only the location text is
 		' rewritten. Any E or N anywhere in tokeiHokui is replaced.
@@ -367,7 +356,7 @@ Public Class Mado
 		If myKoses.showSpectrum = True Then
 			strBuff = strBuff & "　★ＯＯ" & "★ＢＢ" & "★ＡＡ" & "★ＦＦ" & "★ＧＧ" & "★ＫＫ" & "★ＭＭ"
 		End If
-		drawTextArc(strBuff, ang, -90, intFontSizeS, strFontNameS, clrFontColorS, g, zoom)
+		drawTextArc(strBuff, ji, -90, intFontSizeS, strFontNameS, clrFontColorS, g, zoom)
 		If Me.userText <> "" Then
 			' Centred on hour 12, one medium-font row further from the rim than the title.
 			drawTextArc2(userText, 12, -90, intFontSizeL, strFontNameL, clrFontColorL, g, zoom)
@@ -395,13 +384,9 @@ Public Class Mado
 		Dim fontM As Font	   '　フォント
 		Dim fontS As Font	   '　フォント
 		Dim deg As Single
-		Dim zahyo As PointF
-		Dim degZenGen As Single
-		Dim goseiDeg As Single
 		Dim sizeL As Single
 		Dim sizeM As Single
 		Dim sizeS As Single
-		zahyo = New PointF
 
 		br = New SolidBrush(clrFontColorL)
 		br2 = New SolidBrush(clrFontColorM)
@@ -481,8 +466,6 @@ Public Class Mado
  ByVal size As Single, ByVal fontName As String, ByVal fontColor As Color, _
  ByVal g As Graphics, ByVal zoom As Double) As Single
 		Dim fontColor2 As SolidBrush
-		Dim fontColor3 As SolidBrush
-		Dim strBuff As String
 		Dim strBuff2 As String
 		Dim zahyoY As Single
 		Dim sf As StringFormat
@@ -493,31 +476,18 @@ Public Class Mado
 		Dim disp As Single
 		Dim txtLen As Integer
 		Dim strLen As Integer
-		Dim degStr As Single
-		Dim i As Integer
-		Dim utx As Single
-		Dim uty As Single
 		Dim asc As Integer
 		Dim org As New Drawing2D.Matrix   '
 		Dim mat2 As New Matrix
-		Dim pen As Pen
 		Dim pf As PointF
-		'**************************************************
-		Dim spSize As Single
-		Dim br As SolidBrush 
-
 		'**************************************************
 		pf = New PointF
 		fontColor2 = New SolidBrush(fontColor)
 		sf = New StringFormat()
-		pen = New Pen(myKoses.color)
-		br = New SolidBrush(myKoses.color)
-		Dim sekiiDeg As Single
 		Dim zahyo_x As Single
 		Dim zahyo_y As Single
-		Dim degZen As Single
+		Dim jiZen As Single
 		Dim degZenGen As Single
-		Dim r_buff As Single
 		'**************************************************
 		sizeS = size * zoom
 		'フォントの設定
@@ -553,7 +523,7 @@ Public Class Mado
 			txtLen = strBuff4.Length
 		End If
 		'***********************************************************************
-		degZen = ji
+		jiZen = ji
 		For lenStr = 0 To txtLen - 1
 			strBuff2 = strBuff4.Substring(lenStr, 1)
 			asc = Microsoft.VisualBasic.Asc(strBuff2)
@@ -564,11 +534,11 @@ Public Class Mado
 			End If
 			' Converts an arc length into hours: disp / seiyaR radians × 12 / π. With disp = 11
 			' and seiyaR = 250 that is about 0.168 h, or 2.5 degrees.
-			degZen = degZen - disp / (Math.PI * myZahyo.seiyaR) * 12
+			jiZen = jiZen - disp / (Math.PI * myZahyo.seiyaR) * 12
 			'文字列を描画する
 			'Trans Form の開始
-			degZenGen = (degZen * 15) - 180
-			sekiiZahyo.setValue(degZen, zahyoY)
+			degZenGen = (jiZen * 15) - 180
+			sekiiZahyo.setValue(jiZen, zahyoY)
 			zahyo_x = myZahyo.toMelleno(sekiiZahyo).x * zoom
 			zahyo_y = myZahyo.toMelleno(sekiiZahyo).y * zoom
 			pf = New PointF(zahyo_x, zahyo_y)
@@ -583,10 +553,10 @@ Public Class Mado
 			g.DrawString(strBuff2, font, fontColor2, zahyo_x, zahyo_y, sf)
 			g.Transform = org
 
-			degZen = degZen - disp / (Math.PI * myZahyo.seiyaR) * 12 / 2
+			jiZen = jiZen - disp / (Math.PI * myZahyo.seiyaR) * 12 / 2
 		Next
 
-		degZen = ji
+		jiZen = ji
 		For lenStr = 1 To suu
 			strBuff2 = strBuff3.Substring(suu - lenStr, 1)
 			asc = Microsoft.VisualBasic.Asc(strBuff2)
@@ -596,9 +566,9 @@ Public Class Mado
 				disp = size * 1.1
 			End If
 			' This mirrors the first loop: a half step before the glyph and a full step after it.
-			degZen = degZen + disp / (Math.PI * myZahyo.seiyaR) * 12 / 2
-			degZenGen = (degZen * 15) - 180
-			sekiiZahyo.setValue(degZen, zahyoY)
+			jiZen = jiZen + disp / (Math.PI * myZahyo.seiyaR) * 12 / 2
+			degZenGen = (jiZen * 15) - 180
+			sekiiZahyo.setValue(jiZen, zahyoY)
 			zahyo_x = myZahyo.toMelleno(sekiiZahyo).x * zoom
 			zahyo_y = myZahyo.toMelleno(sekiiZahyo).y * zoom
 			pf = New PointF(zahyo_x, zahyo_y)
@@ -609,7 +579,7 @@ Public Class Mado
 			g.DrawString(strBuff2, font, fontColor2, zahyo_x, zahyo_y, sf)
 			g.Transform = org
 
-			degZen = degZen + disp / (Math.PI * myZahyo.seiyaR) * 12
+			jiZen = jiZen + disp / (Math.PI * myZahyo.seiyaR) * 12
 
 		Next
 
@@ -617,7 +587,7 @@ Public Class Mado
 		org.Dispose()
 		sf.Dispose()
 
-		Return degZen
+		Return jiZen
 	End Function
 
 
@@ -628,9 +598,7 @@ Public Class Mado
  ByVal size As Single, ByVal fontName As String, ByVal fontColor As Color, _
  ByVal g As Graphics, ByVal zoom As Double) As Single
 		Dim fontColor2 As SolidBrush
-		Dim fontColor3 As SolidBrush
 		Dim fontColor4 As SolidBrush
-		Dim strBuff As String
 		Dim strBuff2 As String
 		Dim zahyoY As Single
 		Dim sf As StringFormat
@@ -639,19 +607,13 @@ Public Class Mado
 		Dim font As Font
 		Dim lenStr As Integer
 		Dim disp As Single
-		Dim txtLen As Integer
 		Dim strLen As Integer
-		Dim degStr As Single
-		Dim i As Integer
-		Dim utx As Single
-		Dim uty As Single
 		Dim asc As Integer
 		Dim org As New Drawing2D.Matrix	'
 		Dim mat2 As New Matrix
 		Dim pen As Pen
 		Dim pf As PointF
 		'**************************************************
-		Dim spSize As Single
 		Dim br As SolidBrush
 
 		'**************************************************
@@ -664,7 +626,7 @@ Public Class Mado
 		Dim sekiiDeg As Single
 		Dim zahyo_x As Single
 		Dim zahyo_y As Single
-		Dim degZen As Single
+		Dim jiZen As Single
 		Dim degZenGen As Single
 		Dim r_buff As Single
 		'**************************************************
@@ -684,7 +646,7 @@ Public Class Mado
 		zahyoY = deg + ((size + myZahyo.wakuWidth) / myZahyo.seiyaR) * 180 * 1.3
 		disp = size
 
-		degZen = ji
+		jiZen = ji
 		For lenStr = 0 To strLen - 1
 			strBuff2 = text.Substring(lenStr, 1)
 			' Codes from 0 to 255 count as half width (size / 2). Any other code counts as full
@@ -698,11 +660,11 @@ Public Class Mado
 
 			' Each character advances a full width before it is drawn and half a width after, so
 			' characters sit 1.5 widths apart.
-			degZen = degZen - disp / (Math.PI * myZahyo.seiyaR) * 12
+			jiZen = jiZen - disp / (Math.PI * myZahyo.seiyaR) * 12
 
 			' Hours are turned into degrees (× 15), then turned 180 degrees so the glyphs face the
 			' disc centre.
-			degZenGen = (degZen * 15) - 180
+			degZenGen = (jiZen * 15) - 180
 
 			If strBuff2 = "★" Then
 				lenStr = lenStr + 1
@@ -713,7 +675,7 @@ Public Class Mado
 					' Symbols use size / 2 instead of size, so they sit half a font size from the
 					' text row.
 					sekiiDeg = deg + ((size / 2 + myZahyo.wakuWidth) / myZahyo.seiyaR) * 180 * 1.3
-					sekiiZahyo.setValue(degZen, sekiiDeg)
+					sekiiZahyo.setValue(jiZen, sekiiDeg)
 					zahyo_x = myZahyo.toMelleno(sekiiZahyo).x * zoom
 					zahyo_y = myZahyo.toMelleno(sekiiZahyo).y * zoom
 					Select Case strBuff2
@@ -737,7 +699,7 @@ Public Class Mado
 				ElseIf strBuff2 = "Ｏ" Or strBuff2 = "Ｂ" Or strBuff2 = "Ａ" Or strBuff2 = "Ｆ" Or _
 					   strBuff2 = "Ｇ" Or strBuff2 = "Ｋ" Or strBuff2 = "Ｍ" Then
 					sekiiDeg = deg + ((size / 2 + myZahyo.wakuWidth) / myZahyo.seiyaR) * 180 * 1.3
-					sekiiZahyo.setValue(degZen, sekiiDeg)
+					sekiiZahyo.setValue(jiZen, sekiiDeg)
 					zahyo_x = myZahyo.toMelleno(sekiiZahyo).x * zoom
 					zahyo_y = myZahyo.toMelleno(sekiiZahyo).y * zoom
 					Select Case strBuff2
@@ -763,8 +725,8 @@ Public Class Mado
 					strBuff2 = "　"
 				ElseIf strBuff2 = "金" Or strBuff2 = "火" Or strBuff2 = "木" Or _
 					   strBuff2 = "土" Then
-					degStr = deg + ((size / 2 + myZahyo.wakuWidth) / myZahyo.seiyaR) * 180 * 1.3
-					sekiiZahyo.setValue(degZen, degStr)
+					sekiiDeg = deg + ((size / 2 + myZahyo.wakuWidth) / myZahyo.seiyaR) * 180 * 1.3
+					sekiiZahyo.setValue(jiZen, sekiiDeg)
 					zahyo_x = myZahyo.toMelleno(sekiiZahyo).x * zoom
 					zahyo_y = myZahyo.toMelleno(sekiiZahyo).y * zoom
 					' All four planet symbols use the size of Venus.
@@ -785,7 +747,7 @@ Public Class Mado
 
 			' The code character has been replaced by a full-width space, so its slot keeps its
 			' width but shows only the symbol.
-			sekiiZahyo.setValue(degZen, zahyoY)
+			sekiiZahyo.setValue(jiZen, zahyoY)
 			zahyo_x = myZahyo.toMelleno(sekiiZahyo).x * zoom
 			zahyo_y = myZahyo.toMelleno(sekiiZahyo).y * zoom
 			pf = New PointF(zahyo_x, zahyo_y)
@@ -797,7 +759,7 @@ Public Class Mado
 			g.DrawString(strBuff2, font, fontColor2, zahyo_x, zahyo_y, sf)
 			g.Transform = org
 
-			degZen = degZen - disp / (Math.PI * myZahyo.seiyaR) * 12 / 2
+			jiZen = jiZen - disp / (Math.PI * myZahyo.seiyaR) * 12 / 2
 		Next
 
 		mat2.Dispose()
@@ -811,7 +773,7 @@ Public Class Mado
 
 		' Hour after the last character and its trailing half step. A caller can pass it as ji to
 		' continue the text.
-		Return degZen
+		Return jiZen
 	End Function
 
 	Private Sub drawText(ByVal text As String, ByVal ang As Single, ByVal x As Single, _

@@ -71,10 +71,9 @@ Public Class Moon
             FileClose(n)
             'エラー時に埋込みデータから読替える:暫定処置
             '-ssi
-            Dim stdA As String = My.Resources.MOONSSI
             ' Piece 0 is skipped as the header line. Val ignores the line feed left at the start
             ' of each piece by splitting on CR alone, and always reads '.' as the decimal point.
-            aryS = stdA.Split(vbCr)
+            aryS = My.Resources.MOONSSI.Split(vbCr)
             c = aryS.GetUpperBound(0)
             For n = 1 To c
                 aryT = aryS(n).Split(",")
@@ -86,8 +85,7 @@ Public Class Moon
             Next
             pSsi(0).n = c
             '-ssk
-            Dim stdK As String = My.Resources.MOONSSK
-            aryS = stdK.Split(vbCr)
+            aryS = My.Resources.MOONSSK.Split(vbCr)
             c = aryS.GetUpperBound(0)
             For n = 1 To c
                 aryT = aryS(n).Split(",")
@@ -246,15 +244,11 @@ Public Class Moon
         Dim getsurei As Integer
         Dim str As String
         Dim sze As Single
-        Dim fil As Boolean
-        Dim filKage As Boolean
 
         Dim wHanbun As Single = width / 2
         Dim ptuki As Single
 
         getsurei = t.getsurei(gdayJst)
-        fil = fill
-        filKage = bolFillKage
 
         ' The position is recomputed from gdayJst on every draw.
         MyBase.sekii = getSekii
@@ -289,7 +283,7 @@ Public Class Moon
             strAng = -p.sekkeiJi * 15
         End If
         w = width * zoom
-        Me.drawMoon(g, x, y, w, getsurei, ptuki, fil, filKage)
+        Me.drawMoon(g, x, y, w, getsurei, ptuki, fill, bolFillKage)
         str = gdayJst.Day.ToString & "日"
         ' Kept unrounded, so a small zoom still gives a size above 0.
         sze = intFontSize * zoom
@@ -307,11 +301,11 @@ Public Class Moon
         Dim cpoint As PointF
         cpoint = New System.Drawing.PointF()
         Dim my_StringFormat As StringFormat
-        Dim my_Pan As SolidBrush
+        Dim my_Brush As SolidBrush
         Dim my_font As Font
 
         my_StringFormat = New StringFormat()
-        my_Pan = New SolidBrush(fontColor)
+        my_Brush = New SolidBrush(fontColor)
         ' Near hangs the text from the anchor and Far stands it on the anchor, both in the rotated
         ' frame.
         If zenOrNan Then
@@ -332,14 +326,14 @@ Public Class Moon
         my_Matrix_Def.RotateAt(ang, cpoint, System.Drawing.Drawing2D.MatrixOrder.Append)
         my_Matrix = g.Transform
         g.Transform = my_Matrix_Def
-        Call g.DrawString(text, my_font, my_Pan, x, y, my_StringFormat)
+        Call g.DrawString(text, my_font, my_Brush, x, y, my_StringFormat)
         g.Transform = my_Matrix
         my_Matrix_Def.Dispose()
         my_Matrix.Dispose()
         my_StringFormat.Dispose()
         my_font.Dispose()
         ff.Dispose()
-        my_Pan.Dispose()
+        my_Brush.Dispose()
 
     End Sub
 

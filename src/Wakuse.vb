@@ -232,12 +232,10 @@ Public Class Wakuse
     Public Function getSekkei() As Kaku
         Dim y As Double
         Dim x As Double
-        Dim t As Double
         Dim k As New Kaku
 
         x = getUVW(u)
         y = getUVW(v)
-        t = getUVW(w)
 
         ' Atan2 gives -π to π; with empty tables both sums are 0 and the angle is 0.
         k.rad = Math.Atan2(y, x)
@@ -248,14 +246,14 @@ Public Class Wakuse
     Public Function getSekii() As Kaku
         Dim y As Double
         Dim x As Double
-        Dim t As Double
+        Dim z As Double
         Dim a As New Kaku
 
         x = getUVW(u)
         y = getUVW(v)
-        t = getUVW(w)
-        ' The result lies in -π/2 to π/2, its sign following t.
-        a.rad = Math.Atan2(t, Math.Sqrt(x ^ 2 + y ^ 2))
+        z = getUVW(w)
+        ' The result lies in -π/2 to π/2, its sign following z.
+        a.rad = Math.Atan2(z, Math.Sqrt(x ^ 2 + y ^ 2))
 
         Return a
     End Function
@@ -307,7 +305,6 @@ Public Class Wakuse
         Dim z As Single
 
 
-        Dim kpn As New Pen(color)
         Dim br As Brush = New SolidBrush(color)
 
         Dim slm As Single
@@ -393,7 +390,6 @@ Public Class Wakuse
         sz = intNameFontSize * zoom
 
         drawText(zenOrNan, str, zn, tx, ty, sz, clrNameFontColor, strNameFontName, g)
-        kpn.Dispose()
         br.Dispose()
 
     End Sub
@@ -457,7 +453,6 @@ Public Class Wakuse
     Public Sub drawJupiter(ByVal ang As Integer, ByVal x As Single, ByVal y As Single, ByVal w As Single, ByVal cl As Color, ByVal g As Graphics)
 
         Dim kpn As New Pen(cl)
-        Dim br As System.Drawing.Brush = New SolidBrush(cl)
         Dim mat As New System.Drawing.Drawing2D.Matrix
         Dim matt As New System.Drawing.Drawing2D.Matrix
         Dim dx As Single
@@ -491,7 +486,6 @@ Public Class Wakuse
         matt.Dispose()
         mat.Dispose()
         kpn.Dispose()
-        br.Dispose()
 
     End Sub
 
@@ -565,7 +559,6 @@ Public Class Wakuse
     Public Sub drawSaturn(ByVal ang As Integer, ByVal x As Single, ByVal y As Single, ByVal w As Single, ByVal cl As Color, ByVal g As Graphics)
 
         Dim kpn As New Pen(cl)
-        Dim br As System.Drawing.Brush = New SolidBrush(cl)
         Dim mat As New System.Drawing.Drawing2D.Matrix
         Dim matt As New System.Drawing.Drawing2D.Matrix
 
@@ -603,7 +596,6 @@ Public Class Wakuse
         matt.Dispose()
         mat.Dispose()
         kpn.Dispose()
-        br.Dispose()
 
     End Sub
 
