@@ -248,13 +248,13 @@ Public Class Hbml
         Dim kenNum, shiNum As Integer
 
         '行単位で保持している配列
-        Dim htmlOneLine(500) As String
+        Dim hbmlLines(500) As String
         Dim tag As String            ' 解釈するタグ
         Dim attr01 As String         ' タグの第１属性
         Dim attr02 As String         '   第２
         Dim attr03 As String         '   第３
         Dim attr04 As String         '   第４
-        Dim hbmlOneLine As String    ' for文内で使うhtmlOneLine()
+        Dim hbmlOneLine As String    ' for文内で使うhbmlLines()
         Dim line As Integer          ' 行
         Dim j As Integer             ' for文内で使う
         Dim arg() As String    ' 行内を、タグ、属性、値 としてに分離した配列
@@ -264,7 +264,7 @@ Public Class Hbml
         ' index 1, so the loop reads indexes 1 to 500 and stops at the first empty entry. The result therefore needs an empty entry
         ' before its end, or at least 501 entries, or the index runs past its upper bound and
         ' throws.
-        htmlOneLine = Engine.getHtbml(strHbml)
+        hbmlLines = Engine.getHtbml(strHbml)
 
         'テキスト、線、注記のカウンタを初期化
         '--------------------------- 
@@ -282,7 +282,7 @@ Public Class Hbml
             attr03 = ""
             attr04 = ""
 
-            hbmlOneLine = htmlOneLine(line)
+            hbmlOneLine = hbmlLines(line)
 
             If hbmlOneLine <> "" Then
                 arg = hbmlOneLine.Split(";")

@@ -85,24 +85,14 @@ Public Class UsrOdCombo
         Dim cmbpSender As ComboBox
         Dim fBrush As Brush
         Dim clrTemp As Color
-        Dim rectf As RectangleF
-        Dim str As String
         Dim stXbg As Integer
         Dim stYbg As Integer
 
         cmbpSender = DirectCast(sender, ComboBox)
-        fBrush = Brushes.BlueViolet
-        str = cmbpSender.Items(e.Index).ToString
-        rectf.X = e.Bounds.X
-        rectf.Y = e.Bounds.Y
-        stXbg = rectf.X
-        stYbg = rectf.Y
-        rectf.Width = e.Bounds.Width
-        rectf.Height = e.Bounds.Height
+        stXbg = e.Bounds.X
+        stYbg = e.Bounds.Y
         clrTemp = cmbpSender.Items(e.Index)
         fBrush = New SolidBrush(clrTemp)
-
-        e.DrawBackground()
 
         e.DrawBackground()
 
